@@ -1,0 +1,2 @@
+Partial Class NorthwindDataSet
+End Class
