@@ -226,7 +226,7 @@ Partial Class AddEasyReportToVB2008Print
         Me.p.ZDXPosition = 0!
         Me.p.ZDXText = Global.Microsoft.VisualBasic.ChrW(35013) & Global.Microsoft.VisualBasic.ChrW(35746) & Global.Microsoft.VisualBasic.ChrW(32447)
         Me.p.ZDXTextColor = System.Drawing.Color.Black
-        Me.p.ZDXType = VBprinter.VB2008Print.TheZDXTYPE.文本
+        Me.p.ZDXType = VBprinter.VB2008Print.TheZDXTYPE.靠左边装订
         Me.p.ZDYButton2Text = ""
         Me.p.ZDYButton2ToolTipText = ""
         Me.p.ZDYButton2Visible = False

@@ -53,7 +53,7 @@ Public Class ChartletTobmp
             mychart.AppearanceStyle = VBprinter.Chartlet.AppearanceStyles.Pie
             mychart.ChartTitle.Text = "饼图打印测试"
         ElseIf RadioButton3.Checked = True Then '折线图
-            mychart.AppearanceStyle = VBprinter.Chartlet.AppearanceStyles.SmoothLine
+            mychart.AppearanceStyle = VBprinter.Chartlet.AppearanceStyles.Line
             mychart.ChartTitle.Text = "折线图打印测试"
         End If
 
@@ -62,9 +62,9 @@ Public Class ChartletTobmp
             ' Must follow the style branch, which resets the title on each click, so the 3D suffix
             ' is added only once.
             mychart.ChartTitle.Text = mychart.ChartTitle.Text & "(3D效果)"
-            mychart.Dimension = VBprinter.Chartlet.ChartDimensions.dim3D
+            mychart.Dimension = VBprinter.Chartlet.ChartDimensions.Dimensions3D
         Else
-            mychart.Dimension = VBprinter.Chartlet.ChartDimensions.dim2D
+            mychart.Dimension = VBprinter.Chartlet.ChartDimensions.Dimensions2D
         End If
         mychart.YLabels.UnitText = "分数"
 

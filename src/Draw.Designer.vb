@@ -152,7 +152,7 @@ Partial Class Draw
         Me.myp.IsUseDGVPadding = True
         Me.myp.Location = New System.Drawing.Point(0, 0)
         Me.myp.Name = "myp"
-        Me.myp.PageUnits = VBprinter.VB2008Print.PageExportUnit.毫米
+        Me.myp.PageUnits = VBprinter.VB2008Print.PageExportUnit.Millimeter
         Me.myp.PaperKind = System.Drawing.Printing.PaperKind.A4
         Me.myp.PaperLandscape = False
         Me.myp.PaperMargins = New System.Drawing.Printing.Margins(254, 254, 254, 254)

@@ -53,7 +53,7 @@ Partial Class Form11
         Me.p.IsUseDGVPadding = True
         Me.p.Location = New System.Drawing.Point(0, 0)
         Me.p.Name = "p"
-        Me.p.PageUnits = VBprinter.VB2008Print.PageExportUnit.MM
+        Me.p.PageUnits = VBprinter.VB2008Print.PageExportUnit.Millimeter
         Me.p.PaperKind = System.Drawing.Printing.PaperKind.A4
         Me.p.PaperLandscape = True
         Me.p.PaperMargins = New System.Drawing.Printing.Margins(254, 254, 254, 254)

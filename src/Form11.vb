@@ -19,7 +19,7 @@ Public Class Form11
         ' The public fields are read only here, so they must be set before the form loads.
         p.IsImmediatePrintNotPreview = isimmediateprint
         p.IsImmediatePrintNotPreviewShowPrintDialog = IsImmediatePrintNotPreviewShowPrintDialog
-        p.PageUnits = VBprinter.VB2008Print.PageExportUnit.MM
+        p.PageUnits = VBprinter.VB2008Print.PageExportUnit.Millimeter
         '设置列宽
         colwidth(0) = 100
         colwidth(1) = 200

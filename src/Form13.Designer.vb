@@ -290,14 +290,14 @@ Partial Class Form13
         Me.DgVprint1.PrintBackColor = True
         Me.DgVprint1.PrinterName = ""
         Me.DgVprint1.PrintTitlePerPage = True
-        Me.DgVprint1.PrintType = VBprinter.DGVprint.mytype.改进ARC法1
+        Me.DgVprint1.PrintType = VBprinter.DGVprint.mytype.Common
         Me.DgVprint1.PrintZero = False
         Me.DgVprint1.ShapeDepth = 18
         Me.DgVprint1.SortColumn = ""
         Me.DgVprint1.SortMode = System.ComponentModel.ListSortDirection.Ascending
         Me.DgVprint1.SubTitle = ""
         Me.DgVprint1.SubTitleFont = New System.Drawing.Font("宋体", 12.0!)
-        Me.DgVprint1.SubTitleStyle = VBprinter.DGVprint.mysubtitlestyle.居中
+        Me.DgVprint1.SubTitleStyle = VBprinter.DGVprint.TitleStyle.默认
         Me.DgVprint1.SumBackColor = System.Drawing.Color.Empty
         Me.DgVprint1.SumColumns = ""
         Me.DgVprint1.SumFont = Nothing
@@ -317,7 +317,7 @@ Partial Class Form13
         Me.DgVprint1.TableTopLeftTitleAlign = System.Drawing.StringAlignment.Near
         Me.DgVprint1.TableTopMiddleTitleAlign = System.Drawing.StringAlignment.Center
         Me.DgVprint1.TableTopRightTitleAlign = System.Drawing.StringAlignment.Far
-        Me.DgVprint1.TitleTextStyle = VBprinter.DGVprint.mytitlestyle.完整
+        Me.DgVprint1.TitleTextStyle = VBprinter.DGVprint.TitleStyle.默认
         Me.DgVprint1.WaterMarkColor = System.Drawing.Color.Red
         Me.DgVprint1.WaterMarkFont = New System.Drawing.Font("华文行楷", 80.0!, System.Drawing.FontStyle.Bold)
         Me.DgVprint1.WaterMarkLandscape = True

@@ -1,5 +1,4 @@
-Imports DotNetPrint.VBprinter
-Imports DotNetPrint
+Imports VBprinter
 ''' <summary>
 ''' Demonstration buttons: two print a two-page sample directly, and three open Form11 with the row
 ''' count taken from TextBox1.

@@ -162,7 +162,7 @@ Partial Class Form15
         Me.myp.IsUseDGVPadding = True
         Me.myp.Location = New System.Drawing.Point(0, 0)
         Me.myp.Name = "myp"
-        Me.myp.PageUnits = VBprinter.VB2008Print.PageExportUnit.Cm
+        Me.myp.PageUnits = VBprinter.VB2008Print.PageExportUnit.Millimeter
         Me.myp.PaperKind = System.Drawing.Printing.PaperKind.A4
         Me.myp.PaperLandscape = False
         Me.myp.PaperMargins = New System.Drawing.Printing.Margins(100, 100, 100, 100)
@@ -185,7 +185,7 @@ Partial Class Form15
         Me.myp.ZDXPosition = 0.0!
         Me.myp.ZDXText = "装订线"
         Me.myp.ZDXTextColor = System.Drawing.Color.Black
-        Me.myp.ZDXType = VBprinter.VB2008Print.TheZDXTYPE.测距横单
+        Me.myp.ZDXType = VBprinter.VB2008Print.TheZDXTYPE.靠左边装订
         Me.myp.ZDYButtonText = ""
         Me.myp.ZDYButtonToolTipText = ""
         Me.myp.ZDYButtonVisible = True
@@ -255,7 +255,7 @@ Partial Class Form15
         Me.DgVprint1.PrinterName = ""
         Me.DgVprint1.PrintRange = VBprinter.DGVprint.DGVPrintRange.All
         Me.DgVprint1.PrintTitlePerPage = True
-        Me.DgVprint1.PrintType = VBprinter.DGVprint.mytype.Type1
+        Me.DgVprint1.PrintType = VBprinter.DGVprint.mytype.Common
         Me.DgVprint1.PrintZero = False
         Me.DgVprint1.RowHeight = 0.0!
         Me.DgVprint1.ShapeDepth = 20
@@ -263,7 +263,7 @@ Partial Class Form15
         Me.DgVprint1.SortMode = System.ComponentModel.ListSortDirection.Ascending
         Me.DgVprint1.SubTitle = ""
         Me.DgVprint1.SubTitleFont = New System.Drawing.Font("宋体", 12.0!)
-        Me.DgVprint1.SubTitleStyle = VBprinter.DGVprint.TitleStyle.Center
+        Me.DgVprint1.SubTitleStyle = VBprinter.DGVprint.TitleStyle.默认
         Me.DgVprint1.SumBackColor = System.Drawing.Color.Empty
         Me.DgVprint1.SumColumns = "邮政编码"
         Me.DgVprint1.SumFont = Nothing
@@ -283,7 +283,7 @@ Partial Class Form15
         Me.DgVprint1.TableTopLeftTitleAlign = System.Drawing.StringAlignment.Near
         Me.DgVprint1.TableTopMiddleTitleAlign = System.Drawing.StringAlignment.Center
         Me.DgVprint1.TableTopRightTitleAlign = System.Drawing.StringAlignment.Far
-        Me.DgVprint1.TitleTextStyle = VBprinter.DGVprint.Bordertype.All
+        Me.DgVprint1.TitleTextStyle = VBprinter.DGVprint.TitleStyle.默认
         Me.DgVprint1.WaterMarkColor = System.Drawing.Color.Red
         Me.DgVprint1.WaterMarkFont = New System.Drawing.Font("华文行楷", 80.0!, System.Drawing.FontStyle.Bold)
         Me.DgVprint1.WaterMarkLandscape = True
@@ -296,7 +296,7 @@ Partial Class Form15
         Me.DgVprint1.ZDXPosition = 0.0!
         Me.DgVprint1.ZDXText = "装订线"
         Me.DgVprint1.ZDXTextColor = System.Drawing.Color.Black
-        Me.DgVprint1.ZDXType = VBprinter.DGVprint.TheZDXTYPE.测距横单
+        Me.DgVprint1.ZDXType = VBprinter.DGVprint.TheZDXTYPE.靠左边装订
         Me.DgVprint1.ZoomToPaperWidth = True
         '
         'et

@@ -8,7 +8,7 @@ Public Class Form15
         D1.DataSource = NorthwindDataSet.客户
     End Sub
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        DgVprint1.PrintType = VBprinter.DGVprint.mytype.Type1
+        DgVprint1.PrintType = VBprinter.DGVprint.mytype.Common
         DgVprint1.Alignment = StringAlignment.Center
         ' DgVprint1 is shared, so these margins stay in effect for later Button2 prints instead of
         ' the designer's 254,254,254,100.
@@ -25,14 +25,14 @@ Public Class Form15
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
-        DgVprint1.PrintType = VBprinter.DGVprint.mytype.Type1
+        DgVprint1.PrintType = VBprinter.DGVprint.mytype.Common
         DgVprint1.Alignment = StringAlignment.Center
         DgVprint1.SubTitle = "表格小标题"
         DgVprint1.MainTitle = "表格页脚每页重复打印测试(仅需将控件的IsDrawTableFooterEveryPage属性设置为True即可)"
         DgVprint1.TableFooterLeft = "表格页脚内容（左边）"
         DgVprint1.TableFooterRight = "表格页脚内容（右边）"
         DgVprint1.IsDrawTableFooterEveryPage = True
-        DgVprint1.PrintType = VBprinter.DGVprint.mytype.Type1
+        DgVprint1.PrintType = VBprinter.DGVprint.mytype.Common
 
         DgVprint1.Print(Me.D1, False)
 

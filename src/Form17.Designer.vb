@@ -295,7 +295,7 @@ Partial Class Form17
         Me.DgVprint1.PrinterName = ""
         Me.DgVprint1.PrintRange = VBprinter.DGVprint.DGVPrintRange.All
         Me.DgVprint1.PrintTitlePerPage = True
-        Me.DgVprint1.PrintType = VBprinter.DGVprint.mytype.Grid
+        Me.DgVprint1.PrintType = VBprinter.DGVprint.mytype.Common
         Me.DgVprint1.PrintZero = False
         Me.DgVprint1.ReportFooterAlignment = System.Drawing.StringAlignment.Near
         Me.DgVprint1.ReportFooterFont = New System.Drawing.Font("宋体", 12.0!)
@@ -313,7 +313,7 @@ Partial Class Form17
         Me.DgVprint1.SortMode = System.ComponentModel.ListSortDirection.Ascending
         Me.DgVprint1.SubTitle = ""
         Me.DgVprint1.SubTitleFont = New System.Drawing.Font("宋体", 12.0!)
-        Me.DgVprint1.SubTitleStyle = VBprinter.DGVprint.mytextstyle.Left
+        Me.DgVprint1.SubTitleStyle = VBprinter.DGVprint.TitleStyle.默认
         Me.DgVprint1.SumBackColor = System.Drawing.Color.Empty
         Me.DgVprint1.SumColumns = ""
         Me.DgVprint1.SumFont = New System.Drawing.Font("宋体", 10.0!)
@@ -333,7 +333,7 @@ Partial Class Form17
         Me.DgVprint1.TableTopLeftTitleAlign = System.Drawing.StringAlignment.Near
         Me.DgVprint1.TableTopMiddleTitleAlign = System.Drawing.StringAlignment.Center
         Me.DgVprint1.TableTopRightTitleAlign = System.Drawing.StringAlignment.Far
-        Me.DgVprint1.TitleTextStyle = VBprinter.DGVprint.mytextstyle.Left
+        Me.DgVprint1.TitleTextStyle = VBprinter.DGVprint.TitleStyle.默认
         Me.DgVprint1.WaterMarkColor = System.Drawing.Color.Red
         Me.DgVprint1.WaterMarkFont = New System.Drawing.Font("华文行楷", 80.0!, System.Drawing.FontStyle.Bold)
         Me.DgVprint1.WaterMarkLandscape = True
@@ -346,7 +346,7 @@ Partial Class Form17
         Me.DgVprint1.ZDXPosition = 0.0!
         Me.DgVprint1.ZDXText = "装订线"
         Me.DgVprint1.ZDXTextColor = System.Drawing.Color.Black
-        Me.DgVprint1.ZDXType = VBprinter.DGVprint.TheZDXTYPE.Line
+        Me.DgVprint1.ZDXType = VBprinter.DGVprint.TheZDXTYPE.靠左边装订
         Me.DgVprint1.ZoomToPaperWidth = True
         '
         '客户BindingSource

@@ -37,12 +37,12 @@ Public Class Form17
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
-        DgVprint1.PrintType = VBprinter.DGVprint.mytype.Grid
+        DgVprint1.PrintType = VBprinter.DGVprint.mytype.Common
         DgVprint1.Alignment = StringAlignment.Center
         DgVprint1.MainTitle = "以普通表格打印多表头组件"
         DgVprint1.PageHeaderLeft = "页眉内容（左边）"
         DgVprint1.PageHeaderMiddle = "页眉内容（中间）"
-        DgVprint1.PrintType = VBprinter.DGVprint.mytype.Grid
+        DgVprint1.PrintType = VBprinter.DGVprint.mytype.Common
 
         ' Passing the same tree that builds the grid's headers keeps the printed headers in step
         ' with it.

@@ -245,7 +245,7 @@ Partial Class Form18
         Me.myp.IsUseDGVPadding = True
         Me.myp.Location = New System.Drawing.Point(0, 0)
         Me.myp.Name = "myp"
-        Me.myp.PageUnits = VBprinter.VB2008Print.PageExportUnit.Milimeter
+        Me.myp.PageUnits = VBprinter.VB2008Print.PageExportUnit.Millimeter
         Me.myp.PaperKind = System.Drawing.Printing.PaperKind.A4
         Me.myp.PaperLandscape = False
         Me.myp.PaperMargins = New System.Drawing.Printing.Margins(100, 100, 100, 100)
@@ -268,7 +268,7 @@ Partial Class Form18
         Me.myp.ZDXPosition = 0
         Me.myp.ZDXText = "装订线"
         Me.myp.ZDXTextColor = System.Drawing.Color.Black
-        Me.myp.ZDXType = VBprinter.VB2008Print.TheZDXTYPE.Vertical_Left
+        Me.myp.ZDXType = VBprinter.VB2008Print.TheZDXTYPE.靠左边装订
         Me.myp.ZDYButton2Text = ""
         Me.myp.ZDYButton2ToolTipText = ""
         Me.myp.ZDYButton2Visible = False

@@ -62,7 +62,7 @@ Public Class Form18
     Private Sub myp_PrintDocument() Handles myp.PrintDocument
 
         If Me.RadioButton1.Checked Then
-            Me.mychart.AppearanceStyle = Chartlet.AppearanceStyles.Area
+            Me.mychart.AppearanceStyle = Chartlet.AppearanceStyles.Column
             Me.mychart.ChartTitle.Text = "柱状图打印测试"
 
 

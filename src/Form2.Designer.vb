@@ -510,7 +510,7 @@ Partial Class Form2
         Me.myp.OuterBorder = False
         Me.myp.OuterBorderColor = System.Drawing.Color.Black
         Me.myp.OuterBorderWidth = 25.4!
-        Me.myp.PageUnits = VBprinter.VB2008Print.PageExportUnit.Metric
+        Me.myp.PageUnits = VBprinter.VB2008Print.PageExportUnit.Millimeter
         Me.myp.PaperKind = System.Drawing.Printing.PaperKind.A4
         Me.myp.PaperLandscape = False
         Me.myp.PaperMargins = New System.Drawing.Printing.Margins(254, 254, 254, 254)
@@ -533,7 +533,7 @@ Partial Class Form2
         Me.myp.ZDXPosition = 0.0!
         Me.myp.ZDXText = "装订线"
         Me.myp.ZDXTextColor = System.Drawing.Color.Black
-        Me.myp.ZDXType = VBprinter.VB2008Print.TheZDXTYPE.ZDXATBOTTOM
+        Me.myp.ZDXType = VBprinter.VB2008Print.TheZDXTYPE.靠下边装订
         Me.myp.ZDYButton2Text = ""
         Me.myp.ZDYButton2ToolTipText = ""
         Me.myp.ZDYButton2Visible = False
@@ -995,9 +995,9 @@ Partial Class Form2
         Me.DgVprint2.PaperWidth = New Decimal(New Integer() {0, 0, 0, 0})
         Me.DgVprint2.PrintBackColor = True
         Me.DgVprint2.PrinterName = ""
-        Me.DgVprint2.PrintRange = VBprinter.DGVprint.DGVPrintRange.PrintAllPages
+        Me.DgVprint2.PrintRange = VBprinter.DGVprint.DGVPrintRange.All
         Me.DgVprint2.PrintTitlePerPage = True
-        Me.DgVprint2.PrintType = VBprinter.DGVprint.mytype.MY
+        Me.DgVprint2.PrintType = VBprinter.DGVprint.mytype.Common
         Me.DgVprint2.PrintZero = False
         Me.DgVprint2.RowHeight = 0.0!
         Me.DgVprint2.ShapeDepth = 8
@@ -1038,7 +1038,7 @@ Partial Class Form2
         Me.DgVprint2.ZDXPosition = 0.0!
         Me.DgVprint2.ZDXText = "装订线"
         Me.DgVprint2.ZDXTextColor = System.Drawing.Color.Black
-        Me.DgVprint2.ZDXType = VBprinter.DGVprint.TheZDXTYPE.ZDXATBOTTOM
+        Me.DgVprint2.ZDXType = VBprinter.DGVprint.TheZDXTYPE.靠下边装订
         Me.DgVprint2.ZoomToPaperWidth = True
         '
         'DgVprint1
@@ -1111,9 +1111,9 @@ Partial Class Form2
         Me.DgVprint1.PaperWidth = New Decimal(New Integer() {0, 0, 0, 0})
         Me.DgVprint1.PrintBackColor = True
         Me.DgVprint1.PrinterName = ""
-        Me.DgVprint1.PrintRange = VBprinter.DGVprint.DGVPrintRange.PrintAllPages
+        Me.DgVprint1.PrintRange = VBprinter.DGVprint.DGVPrintRange.All
         Me.DgVprint1.PrintTitlePerPage = True
-        Me.DgVprint1.PrintType = VBprinter.DGVprint.mytype.MY
+        Me.DgVprint1.PrintType = VBprinter.DGVprint.mytype.Common
         Me.DgVprint1.PrintZero = False
         Me.DgVprint1.RowHeight = 0.0!
         Me.DgVprint1.ShapeDepth = 18
@@ -1154,7 +1154,7 @@ Partial Class Form2
         Me.DgVprint1.ZDXPosition = 0.0!
         Me.DgVprint1.ZDXText = "装订线"
         Me.DgVprint1.ZDXTextColor = System.Drawing.Color.Black
-        Me.DgVprint1.ZDXType = VBprinter.DGVprint.TheZDXTYPE.ZDXATBOTTOM
+        Me.DgVprint1.ZDXType = VBprinter.DGVprint.TheZDXTYPE.靠下边装订
         Me.DgVprint1.ZoomToPaperWidth = True
         '
         '客户TableAdapter

@@ -92,7 +92,7 @@ Partial Class Form21
         Me.myp.ZDXPosition = 0!
         Me.myp.ZDXText = "装订线"
         Me.myp.ZDXTextColor = System.Drawing.Color.Black
-        Me.myp.ZDXType = VBprinter.VB2008Print.TheZDXTYPE.Left
+        Me.myp.ZDXType = VBprinter.VB2008Print.TheZDXTYPE.靠左边装订
         Me.myp.ZDYButton2Text = ""
         Me.myp.ZDYButton2ToolTipText = ""
         Me.myp.ZDYButton2Visible = False

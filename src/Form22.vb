@@ -107,7 +107,7 @@ Public Class Form22
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         Dim myprinter As New VB2008Print
         Dim mypage As Integer
-        myprinter.PageUnits = PageExportUnit.pExCentimeter
+        myprinter.PageUnits = PageExportUnit.Millimeter
         If RadioButton2.Checked Then
             myprinter.PaperLandscape = True
         Else
@@ -174,7 +174,7 @@ Public Class Form22
             myprinter.IsDrawTableFooterEveryPage = False
         End If
 
-        myprinter.PageUnits = PageExportUnit.pExCentimeter
+        myprinter.PageUnits = PageExportUnit.Millimeter
         If RadioButton2.Checked Then
             myprinter.PaperLandscape = True
         Else
@@ -268,7 +268,7 @@ Public Class Form22
         Else
             myprinter.PaperLandscape = True
         End If
-        myprinter.PageUnits = PageExportUnit.pExCentimeter
+        myprinter.PageUnits = PageExportUnit.Millimeter
         myprinter.NewDoc()
         myprinter.NewPage()
         Dim XEdge As Single = 30 '页面左右边界宽度

@@ -174,7 +174,7 @@ Partial Class Form4
         Me.DgVprint1.PaperMargins = New System.Drawing.Printing.Margins(254, 254, 254, 254)
         Me.DgVprint1.PrintBackColor = True
         Me.DgVprint1.PrintTitlePerPage = True
-        Me.DgVprint1.PrintType = VBprinter.DGVprint.mytype.DoubleInt
+        Me.DgVprint1.PrintType = VBprinter.DGVprint.mytype.Common
         Me.DgVprint1.PrintZero = False
         Me.DgVprint1.ShapeDepth = 18
         Me.DgVprint1.SubTitle = ""

@@ -42,7 +42,7 @@ Public Class Form4
         DgVprint1.MainTitle = "以普通表格打印产品表"
         DgVprint1.PageHeaderLeft = "页眉内容（左边）"
         DgVprint1.PageHeaderMiddle = "页眉内容（中间）"
-        DgVprint1.PrintType = VBprinter.DGVprint.mytype.DoubleInt
+        DgVprint1.PrintType = VBprinter.DGVprint.mytype.Common
         DgVprint1.Print(Me.NorthwindDataSet.产品, False, "", Nothing)
     End Sub
 
@@ -50,7 +50,7 @@ Public Class Form4
         '不显示表格设置界面以每页2栏样式打印产品表的内容
         DgVprint1.MainTitle = "分栏打印（2栏打印产品表）"
         DgVprint1.Alignment = StringAlignment.Center
-        DgVprint1.PrintType = VBprinter.DGVprint.mytype.Power
+        DgVprint1.PrintType = VBprinter.DGVprint.mytype.Columns
         DgVprint1.Columns = 2
         DgVprint1.ColumnSpace = 50
         DgVprint1.LastPageMode = True
@@ -65,7 +65,7 @@ Public Class Form4
         '不显示表格设置界面以横向跨页样式打印供应商表的内容
         DgVprint1.MainTitle = "横向跨页打印供应商表"
         DgVprint1.Alignment = StringAlignment.Center
-        DgVprint1.PrintType = VBprinter.DGVprint.mytype.CrossType
+        DgVprint1.PrintType = VBprinter.DGVprint.mytype.SingleRowFromLeftToRight
         DgVprint1.TableFooterLeft = "表格页脚内容（左边）"
         DgVprint1.TableFooterMiddle = "表格脚眉内容（中边）"
         DgVprint1.TableFooterRight = "表格页脚内容（右边）"
@@ -79,7 +79,7 @@ Public Class Form4
     Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
         '不显示表格设置界面以工资条样式打印产品表的内容
         DgVprint1.MainTitle = "工资条形式打印产品表"
-        DgVprint1.PrintType = VBprinter.DGVprint.mytype.PowerInt
+        DgVprint1.PrintType = VBprinter.DGVprint.mytype.SingleColumnrowSplit
         DgVprint1.LineSpace = 50
         DgVprint1.PrintZero = False
         DgVprint1.Print(Me.NorthwindDataSet.产品, False, "", Nothing)

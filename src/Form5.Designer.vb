@@ -888,7 +888,7 @@ Partial Class Form5
         Me.DgVprint1.PrintBackColor = True
         Me.DgVprint1.PrinterName = ""
         Me.DgVprint1.PrintTitlePerPage = True
-        Me.DgVprint1.PrintType = VBprinter.DGVprint.mytype.Inner
+        Me.DgVprint1.PrintType = VBprinter.DGVprint.mytype.Common
         Me.DgVprint1.PrintZero = False
         Me.DgVprint1.ShapeDepth = 18
         Me.DgVprint1.SortColumn = ""
@@ -973,7 +973,7 @@ Partial Class Form5
         Me.DgVprint2.PrintBackColor = True
         Me.DgVprint2.PrinterName = ""
         Me.DgVprint2.PrintTitlePerPage = True
-        Me.DgVprint2.PrintType = VBprinter.DGVprint.mytype.Inner
+        Me.DgVprint2.PrintType = VBprinter.DGVprint.mytype.Common
         Me.DgVprint2.PrintZero = False
         Me.DgVprint2.ShapeDepth = 18
         Me.DgVprint2.SortColumn = ""

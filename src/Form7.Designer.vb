@@ -82,7 +82,7 @@ Partial Class Form7
         Me.myp.OuterBorder = False
         Me.myp.OuterBorderColor = System.Drawing.Color.Black
         Me.myp.OuterBorderWidth = 5.08!
-        Me.myp.PageUnits = VBprinter.VB2008Print.PageExportUnit.CM
+        Me.myp.PageUnits = VBprinter.VB2008Print.PageExportUnit.Millimeter
         Me.myp.PaperKind = System.Drawing.Printing.PaperKind.A4
         Me.myp.PaperLandscape = False
         Me.myp.PaperMargins = New System.Drawing.Printing.Margins(254, 254, 254, 254)
@@ -105,7 +105,7 @@ Partial Class Form7
         Me.myp.ZDXPosition = 0.0!
         Me.myp.ZDXText = "装订线"
         Me.myp.ZDXTextColor = System.Drawing.Color.Black
-        Me.myp.ZDXType = VBprinter.VB2008Print.TheZDXTYPE.LEFTRIGHT
+        Me.myp.ZDXType = VBprinter.VB2008Print.TheZDXTYPE.靠左边装订
         Me.myp.ZDYButton2Text = ""
         Me.myp.ZDYButton2ToolTipText = ""
         Me.myp.ZDYButton2Visible = False
@@ -180,7 +180,7 @@ Partial Class Form7
         Me.VB2008Print1.OuterBorder = False
         Me.VB2008Print1.OuterBorderColor = System.Drawing.Color.Black
         Me.VB2008Print1.OuterBorderWidth = 2.0!
-        Me.VB2008Print1.PageUnits = VBprinter.VB2008Print.PageExportUnit.MM
+        Me.VB2008Print1.PageUnits = VBprinter.VB2008Print.PageExportUnit.Millimeter
         Me.VB2008Print1.PaperKind = System.Drawing.Printing.PaperKind.A4
         Me.VB2008Print1.PaperLandscape = False
         Me.VB2008Print1.PaperMargins = New System.Drawing.Printing.Margins(100, 100, 100, 100)
@@ -203,7 +203,7 @@ Partial Class Form7
         Me.VB2008Print1.ZDXPosition = 0.0!
         Me.VB2008Print1.ZDXText = "装订线"
         Me.VB2008Print1.ZDXTextColor = System.Drawing.Color.Black
-        Me.VB2008Print1.ZDXType = VBprinter.VB2008Print.TheZDXTYPE.LEFTRIGHT
+        Me.VB2008Print1.ZDXType = VBprinter.VB2008Print.TheZDXTYPE.靠左边装订
         Me.VB2008Print1.ZDYButton2Text = ""
         Me.VB2008Print1.ZDYButton2ToolTipText = ""
         Me.VB2008Print1.ZDYButton2Visible = False

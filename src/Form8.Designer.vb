@@ -115,7 +115,7 @@ Partial Class Form8
         Me.myp.IsUseDGVPadding = True
         Me.myp.Location = New System.Drawing.Point(0, 0)
         Me.myp.Name = "myp"
-        Me.myp.PageUnits = VBprinter.VB2008Print.PageExportUnit.MM
+        Me.myp.PageUnits = VBprinter.VB2008Print.PageExportUnit.Millimeter
         Me.myp.PaperKind = System.Drawing.Printing.PaperKind.A4
         Me.myp.PaperLandscape = False
         Me.myp.PaperMargins = New System.Drawing.Printing.Margins(254, 254, 254, 254)

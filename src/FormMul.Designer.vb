@@ -213,7 +213,7 @@ Partial Class FormMul
         Me.myp.ZDXPosition = 0
         Me.myp.ZDXText = "装订线"
         Me.myp.ZDXTextColor = System.Drawing.Color.Black
-        Me.myp.ZDXType = VBprinter.VB2008Print.TheZDXTYPE.ToolBarButton
+        Me.myp.ZDXType = VBprinter.VB2008Print.TheZDXTYPE.靠左边装订
         Me.myp.ZDYButton2Text = ""
         Me.myp.ZDYButton2ToolTipText = ""
         Me.myp.ZDYButton2Visible = False
@@ -429,9 +429,9 @@ Partial Class FormMul
         Me.DgVprint1.PaperWidth = CType(0, Decimal)
         Me.DgVprint1.PrintBackColor = True
         Me.DgVprint1.PrinterName = ""
-        Me.DgVprint1.PrintRange = VBprinter.DGVprint.DGVPrintRange.AllPages
+        Me.DgVprint1.PrintRange = VBprinter.DGVprint.DGVPrintRange.All
         Me.DgVprint1.PrintTitlePerPage = True
-        Me.DgVprint1.PrintType = VBprinter.DGVprint.mytype.PrintThisRange
+        Me.DgVprint1.PrintType = VBprinter.DGVprint.mytype.Common
         Me.DgVprint1.PrintZero = False
         Me.DgVprint1.RowHeight = 0
         Me.DgVprint1.ShapeDepth = 18
@@ -472,7 +472,7 @@ Partial Class FormMul
         Me.DgVprint1.ZDXPosition = 0
         Me.DgVprint1.ZDXText = "装订线"
         Me.DgVprint1.ZDXTextColor = System.Drawing.Color.Black
-        Me.DgVprint1.ZDXType = VBprinter.DGVprint.TheZDXTYPE.ToolBarButton
+        Me.DgVprint1.ZDXType = VBprinter.DGVprint.TheZDXTYPE.靠左边装订
         Me.DgVprint1.ZoomToPaperWidth = True
         '
         'DgVprint2
@@ -543,9 +543,9 @@ Partial Class FormMul
         Me.DgVprint2.PaperWidth = CType(0, Decimal)
         Me.DgVprint2.PrintBackColor = True
         Me.DgVprint2.PrinterName = ""
-        Me.DgVprint2.PrintRange = VBprinter.DGVprint.DGVPrintRange.AllPages
+        Me.DgVprint2.PrintRange = VBprinter.DGVprint.DGVPrintRange.All
         Me.DgVprint2.PrintTitlePerPage = True
-        Me.DgVprint2.PrintType = VBprinter.DGVprint.mytype.PrintThisRange
+        Me.DgVprint2.PrintType = VBprinter.DGVprint.mytype.Common
         Me.DgVprint2.PrintZero = False
         Me.DgVprint2.RowHeight = 0
         Me.DgVprint2.ShapeDepth = 18
@@ -586,7 +586,7 @@ Partial Class FormMul
         Me.DgVprint2.ZDXPosition = 0
         Me.DgVprint2.ZDXText = "装订线"
         Me.DgVprint2.ZDXTextColor = System.Drawing.Color.Black
-        Me.DgVprint2.ZDXType = VBprinter.DGVprint.TheZDXTYPE.ToolBarButton
+        Me.DgVprint2.ZDXType = VBprinter.DGVprint.TheZDXTYPE.靠左边装订
         Me.DgVprint2.ZoomToPaperWidth = True
         '
         '供应商BindingSource

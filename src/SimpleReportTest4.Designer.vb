@@ -208,7 +208,7 @@ Partial Class SimpleReportTest4
         Me.p.OuterBorderColor = System.Drawing.Color.Black
         Me.p.OuterBorderWidth = 2.0!
         Me.p.PageScale = 1.0!
-        Me.p.PageUnits = VBprinter.VB2008Print.PageExportUnit.Millimeters
+        Me.p.PageUnits = VBprinter.VB2008Print.PageExportUnit.Millimeter
         Me.p.PaperBackColor = System.Drawing.SystemColors.AppWorkspace
         Me.p.PaperForeColor = System.Drawing.Color.White
         Me.p.PaperKind = System.Drawing.Printing.PaperKind.A4
@@ -233,7 +233,7 @@ Partial Class SimpleReportTest4
         Me.p.ZDXPosition = 0!
         Me.p.ZDXText = "装订线"
         Me.p.ZDXTextColor = System.Drawing.Color.Black
-        Me.p.ZDXType = VBprinter.VB2008Print.TheZDXTYPE.Vertical
+        Me.p.ZDXType = VBprinter.VB2008Print.TheZDXTYPE.靠左边装订
         Me.p.ZDYButton2Text = ""
         Me.p.ZDYButton2ToolTipText = ""
         Me.p.ZDYButton2Visible = False

@@ -199,7 +199,7 @@ Partial Class EasyReportToVB2008Print
         Me.p.OuterBorder = False
         Me.p.OuterBorderColor = System.Drawing.Color.Black
         Me.p.OuterBorderWidth = 2!
-        Me.p.PageUnits = VBprinter.VB2008Print.PageExportUnit.CM
+        Me.p.PageUnits = VBprinter.VB2008Print.PageExportUnit.Millimeter
         Me.p.PaperKind = System.Drawing.Printing.PaperKind.A4
         Me.p.PaperLandscape = False
         Me.p.PaperMargins = New System.Drawing.Printing.Margins(100, 100, 100, 100)
@@ -222,7 +222,7 @@ Partial Class EasyReportToVB2008Print
         Me.p.ZDXPosition = 0!
         Me.p.ZDXText = "装订线"
         Me.p.ZDXTextColor = System.Drawing.Color.Black
-        Me.p.ZDXType = VBprinter.VB2008Print.TheZDXTYPE.左边
+        Me.p.ZDXType = VBprinter.VB2008Print.TheZDXTYPE.靠左边装订
         Me.p.ZDYButton2Text = ""
         Me.p.ZDYButton2ToolTipText = ""
         Me.p.ZDYButton2Visible = False

@@ -285,7 +285,7 @@ Partial Class printpapersize
         Me.myp.ZDXPosition = 0!
         Me.myp.ZDXText = "装订线"
         Me.myp.ZDXTextColor = System.Drawing.Color.Black
-        Me.myp.ZDXType = VBprinter.VB2008Print.TheZDXTYPE.LEFT
+        Me.myp.ZDXType = VBprinter.VB2008Print.TheZDXTYPE.靠左边装订
         Me.myp.ZDYButton2Text = ""
         Me.myp.ZDYButton2ToolTipText = ""
         Me.myp.ZDYButton2Visible = False
@@ -375,7 +375,7 @@ Partial Class printpapersize
         Me.DgVprint1.PrinterName = ""
         Me.DgVprint1.PrintRange = VBprinter.DGVprint.DGVPrintRange.ALL
         Me.DgVprint1.PrintTitlePerPage = True
-        Me.DgVprint1.PrintType = VBprinter.DGVprint.mytype.Table
+        Me.DgVprint1.PrintType = VBprinter.DGVprint.mytype.Common
         Me.DgVprint1.PrintZero = False
         Me.DgVprint1.RowHeight = 0!
         Me.DgVprint1.ShapeDepth = 20
@@ -416,7 +416,7 @@ Partial Class printpapersize
         Me.DgVprint1.ZDXPosition = 0!
         Me.DgVprint1.ZDXText = "装订线"
         Me.DgVprint1.ZDXTextColor = System.Drawing.Color.Black
-        Me.DgVprint1.ZDXType = VBprinter.DGVprint.TheZDXTYPE.LEFT
+        Me.DgVprint1.ZDXType = VBprinter.DGVprint.TheZDXTYPE.靠左边装订
         Me.DgVprint1.ZoomToPaperWidth = True
         '
         '客户BindingSource

@@ -11,7 +11,7 @@ Public Class printzdx
     Private Sub printzdx_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Units and gutter drawing are set before the first preview, so it already shows the
         ' gutter.
-        myp.PageUnits = VBprinter.VB2008Print.PageExportUnit.毫米
+        myp.PageUnits = VBprinter.VB2008Print.PageExportUnit.Millimeter
         myp.IsDrawZDX = True
         myp.InvalidatePreview()
     End Sub
