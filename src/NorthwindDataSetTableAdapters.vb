@@ -48,8 +48,18 @@ Namespace NorthwindDataSetTableAdapters
         End Sub
 
         Public Overridable Function Fill(dataTable As DataTable) As Integer
+            BoundViews(dataTable).ForEach(Sub(v) v.AllowNew = False)
             If ClearBeforeFill Then dataTable.Clear()
             Return Adapter.Fill(dataTable)
+        End Function
+
+        ' Under Mono a DataGridView whose list goes from empty to filled makes its new-row line current
+        ' before it adds the rows, and so adds a blank data row and shows none of the others. The grids
+        ' bound to a filled table therefore offer no new-row line.
+        Private Shared Function BoundViews(table As DataTable) As List(Of DataView)
+            Const Hidden = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+            Dim listeners = CType(GetType(DataTable).GetField("_dataViewListeners", Hidden).GetValue(table), IEnumerable)
+            Return listeners.Cast(Of Object)().Select(Function(l) CType(l.GetType().GetField("_dvWeak", Hidden).GetValue(l), WeakReference).Target).OfType(Of DataView)().ToList()
         End Function
 
         Public Overridable Function Update(dataTable As DataTable) As Integer

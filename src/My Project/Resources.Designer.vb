@@ -36,9 +36,9 @@ Namespace My.Resources
             End Get
         End Property
 
-        Friend ReadOnly Property myico() As Global.System.Drawing.Icon
+        Friend ReadOnly Property myico() As Global.System.Drawing.Bitmap
             Get
-                Return CType(ResourceManager.GetObject("myico", resourceCulture), Global.System.Drawing.Icon)
+                Return CType(ResourceManager.GetObject("myico", resourceCulture), Global.System.Drawing.Bitmap)
             End Get
         End Property
 
