@@ -35,3 +35,15 @@ Public Class EasyReport
     End Sub
 
 End Class
+
+Partial Public Class VB2008Print
+
+    ''' <summary>Shows a report in its text form (EasyReport.GetReportString) in this control.</summary>
+    Public Sub OpenReportByString(ByVal reportString As String, Optional ByVal flag As Boolean = False)
+    End Sub
+
+    ''' <summary>Adds the pages of a report in its text form after the current page.</summary>
+    Public Sub AddReportByString(ByVal reportString As String)
+    End Sub
+
+End Class

@@ -21,3 +21,11 @@ Public Class SimpleReport
     End Function
 
 End Class
+
+Partial Public Class VB2008Print
+
+    ''' <summary>Adds the pages of a SimpleReport printed with a scheme file to the current document.</summary>
+    Public Sub PrintSimpleReport(ByVal schemeFile As String, ByVal report As SimpleReport)
+    End Sub
+
+End Class

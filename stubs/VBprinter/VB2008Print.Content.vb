@@ -1,5 +1,5 @@
 ' Stand-in for the outside print library VBprinter: what VB2008Print prints besides text, cells,
-' graphics and tables: rich text, tree views, charts and the pages of reports.
+' graphics and tables: rich text, tree views and charts.
 Partial Public Class VB2008Print
 
     Public Sub DrawRichTextBox(ByVal richTextBox As RichTextBox)
@@ -25,15 +25,6 @@ Partial Public Class VB2008Print
             End Using
             PutImage(picture, box, False, StringAlignment.Near, StringAlignment.Near)
         End Using
-    End Sub
-
-    Public Sub OpenReportByString(ByVal reportString As String, Optional ByVal flag As Boolean = False)
-    End Sub
-
-    Public Sub AddReportByString(ByVal reportString As String)
-    End Sub
-
-    Public Sub PrintSimpleReport(ByVal schemeFile As String, ByVal report As SimpleReport)
     End Sub
 
 End Class
