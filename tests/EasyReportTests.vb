@@ -12,13 +12,6 @@ Public Class EasyReportTests
 
     Private Shared ReadOnly ExeFolder As String = Path.GetDirectoryName(GetType(test.Form1).Assembly.Location)
 
-    ''' <summary>The forms read the templates beside the exe, which the test runner may have shadow-copied.</summary>
-    Shared Sub New()
-        For Each template In Directory.GetFiles(AppDomain.CurrentDomain.BaseDirectory, "*.mb")
-            File.Copy(template, Path.Combine(ExeFolder, Path.GetFileName(template)), True)
-        Next
-    End Sub
-
     Private Shared Function Find(ByVal c As Control) As VB2008Print
         Return If(TryCast(c, VB2008Print), c.Controls.Cast(Of Control)().Select(AddressOf Find).FirstOrDefault(Function(p) p IsNot Nothing))
     End Function
@@ -108,6 +101,8 @@ Public Class EasyReportTests
     Public Sub DesignerPreviewsTheEditedTemplateAndSavesItToItsFile()
         Ui.Run(Sub()
                    Dim form = Open(Of test.Formreport)()
+                   Dim file = Path.Combine(ExeFolder, "普通报表.mb")
+                   Dim original = IO.File.ReadAllText(file)
                    Dim previewed As Boolean
                    Click(form.Button1, Function(f)
                                            Dim designer = CType(f, ReportDesigner)
@@ -120,10 +115,10 @@ Public Class EasyReportTests
                                            designer.SaveButton.PerformClick()
                                            Return False
                                        End Function)
+                   Dim saved = IO.File.ReadAllText(file)
+                   IO.File.WriteAllText(file, original)
                    Assert.True(previewed)
-                   Dim file = Path.Combine(ExeFolder, "普通报表.mb")
-                   Assert.Contains("Text=""产品订购月报""", IO.File.ReadAllText(file))
-                   IO.File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "普通报表.mb"), file, True)
+                   Assert.Contains("Text=""产品订购月报""", saved)
                    form.Close()
                End Sub)
     End Sub
