@@ -77,7 +77,7 @@ Public Class PageItem
     <XmlIgnore> Friend CachedImage As Image
 
     Friend Sub SetFont(ByVal font As Font)
-        FontName = font.Name
+        FontName = VB2008Print.PrintFamily(font)
         FontSize = font.SizeInPoints
         FontStyle = font.Style
     End Sub
@@ -119,18 +119,41 @@ Public Class PageItem
         End Using
     End Sub
 
-    Friend Sub SetPen(ByVal pen As Pen, ByVal scale As Single)
+    Friend Sub SetPen(ByVal pen As Pen, ByVal scale As Single, Optional ByVal origin As PointF = Nothing)
         PenWidth = pen.Width * scale
         Dash = pen.DashStyle
         StartCap = pen.StartCap
         EndCap = pen.EndCap
-        SetBrush(pen.Brush, scale, Drawing.Color.FromArgb(Color))
+        SetBrush(pen.Brush, scale, Drawing.Color.FromArgb(Color), origin)
         If pen.PenType = PenType.SolidColor Then Color = pen.Color.ToArgb()
     End Sub
+
+    <Runtime.InteropServices.DllImport("gdiplus")>
+    Private Shared Function GdipGetBrushType(ByVal brush As IntPtr, ByRef type As Integer) As Integer
+    End Function
+
+    <Runtime.InteropServices.DllImport("gdiplus")>
+    Private Shared Function GdipCloneBrush(ByVal brush As IntPtr, ByRef clone As IntPtr) As Integer
+    End Function
+
+    ''' <summary>
+    ''' The brush as it paints. Mono hands out a gradient pen's brush (Pen.Brush) as a SolidBrush
+    ''' around the native gradient brush; the gradient is then taken from a copy of that.
+    ''' </summary>
+    Private Shared Function RealBrush(ByVal brush As Brush) As Brush
+        If Not TypeOf brush Is SolidBrush Then Return brush
+        Dim flags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+        Dim field = GetType(Brush).GetField("_nativeBrush", flags)
+        Dim kind As Integer, copy As IntPtr
+        If field Is Nothing OrElse GdipGetBrushType(CType(field.GetValue(brush), IntPtr), kind) <> 0 OrElse kind <> 4 Then Return brush
+        If GdipCloneBrush(CType(field.GetValue(brush), IntPtr), copy) <> 0 Then Return brush
+        Return CType(Activator.CreateInstance(GetType(LinearGradientBrush), flags, Nothing, {copy}, Nothing), Brush)
+    End Function
 
     ''' <summary>Keeps a solid or linear gradient brush; the gradient's box is given in caller units.</summary>
     Friend Sub SetBrush(ByVal brush As Brush, ByVal scale As Single, ByVal fallback As Color, Optional ByVal origin As PointF = Nothing)
         Color = fallback.ToArgb()
+        brush = RealBrush(brush)
         If TypeOf brush Is SolidBrush Then
             Color = CType(brush, SolidBrush).Color.ToArgb()
         ElseIf TypeOf brush Is LinearGradientBrush Then
@@ -139,7 +162,8 @@ Public Class PageItem
             Color2 = gradient.LinearColors(1).ToArgb()
             Dim box = gradient.Rectangle
             GradientBounds = New RectangleF(origin.X + box.X * scale, origin.Y + box.Y * scale, box.Width * scale, box.Height * scale)
-            GradientAngle = If(box.Width > 0 AndAlso box.Height > 0, CSng(Math.Atan2(box.Height, box.Width) * 180 / Math.PI), 0)
+            Dim turn = gradient.Transform.Elements
+            GradientAngle = CSng(Math.Atan2(turn(1), turn(0)) * 180 / Math.PI)
         End If
     End Sub
 
@@ -205,39 +229,107 @@ Public Class PageItem
 
     ''' <summary>
     ''' Text styles, as Form2 names them: 0 plain, 1 hollow, 2 shadow, 3 hollow with shadow,
-    ''' 4 emboss, 5 another emboss (sunken), 6 block text.
+    ''' 4 emboss, 5 another emboss (sunken), 6 block text. The lines are broken as the text was
+    ''' measured when it was laid out, and each is drawn unwrapped, so that every device (whose
+    ''' glyph widths differ a little with its resolution) shows the same lines; vertical text
+    ''' stands one character a line, in columns from right to left.
     ''' </summary>
     Private Sub DrawStyledText(ByVal g As Graphics)
-        Dim Text = Shown(Me.Text, Vertical)
+        If String.IsNullOrEmpty(Text) Then Return
         Using font = GetFont(), format = GetFormat(), brush = MakeBrush()
-            Dim offset = Math.Max(1.0F, FontSize / 12)
-            Dim shifted = Function(dx As Single, dy As Single) New RectangleF(Bounds.X + dx, Bounds.Y + dy, Bounds.Width, Bounds.Height)
-            Select Case Style
-                Case 1, 3
-                    If Style = 3 Then g.DrawString(Text, font, Brushes.Gray, shifted(offset, offset), format)
-                    Using path As New GraphicsPath(), pen As New Pen(Drawing.Color.FromArgb(Color), Math.Max(0.5F, FontSize / 30))
-                        path.AddString(Text, font.FontFamily, font.Style, FontSize * 100 / 72, Bounds, format)
-                        If Style = 3 Then g.FillPath(Brushes.White, path)
-                        g.DrawPath(pen, path)
-                    End Using
-                Case 2
-                    g.DrawString(Text, font, Brushes.Gray, shifted(offset, offset), format)
-                    g.DrawString(Text, font, brush, Bounds, format)
-                Case 4, 5
-                    Dim sign = If(Style = 4, 1, -1)
-                    g.DrawString(Text, font, Brushes.White, shifted(-offset * sign, -offset * sign), format)
-                    g.DrawString(Text, font, Brushes.DimGray, shifted(offset * sign, offset * sign), format)
-                    g.DrawString(Text, font, Brushes.Silver, Bounds, format)
-                Case 6
-                    For depth = CInt(offset * 3) To 1 Step -1
-                        g.DrawString(Text, font, Brushes.DimGray, shifted(depth, depth), format)
-                    Next
-                    g.DrawString(Text, font, brush, Bounds, format)
-                Case Else
-                    g.DrawString(Text, font, brush, Bounds, format)
-            End Select
+            format.FormatFlags = format.FormatFlags Or StringFormatFlags.NoWrap Or StringFormatFlags.NoClip
+            format.LineAlignment = StringAlignment.Near
+            Dim one = VB2008Print.LineSize(font)
+            Dim place = Function(room As Single, used As Single, align As StringAlignment) (room - used) * CInt(align) / 2
+            Dim state = g.Save()
+            Dim slack = Bounds.Width * 0.04F + 2
+            g.SetClip(New RectangleF(Bounds.X - slack, Bounds.Y - one.Height / 5, Bounds.Width + 2 * slack, Bounds.Height + one.Height * 2 / 5), CombineMode.Replace)
+            If Vertical Then
+                Dim chars = Text.Replace(vbCr, "").Replace(vbLf, "")
+                Dim perColumn = Math.Max(1, CInt(Math.Floor((Bounds.Height + 1) / one.Height)))
+                Dim columns = CInt(Math.Ceiling(chars.Length / perColumn))
+                Dim x0 = Bounds.X + place(Bounds.Width, columns * one.Width, Alignment)
+                Dim y0 = Bounds.Y + place(Bounds.Height, Math.Min(chars.Length, perColumn) * one.Height, LineAlignment)
+                format.Alignment = StringAlignment.Center
+                For k = 0 To chars.Length - 1
+                    Dim box As New RectangleF(x0 + (columns - 1 - k \ perColumn) * one.Width, y0 + (k Mod perColumn) * one.Height, one.Width, one.Height)
+                    DrawStyledLine(g, chars(k), box, font, format, brush)
+                Next
+            Else
+                Dim lines = VB2008Print.BreakLines(Text, font, If(NoWrap, 0, Bounds.Width))
+                Dim y0 = Bounds.Y + place(Bounds.Height, lines.Count * one.Height, LineAlignment)
+                For i = 0 To lines.Count - 1
+                    DrawStyledLine(g, lines(i), New RectangleF(Bounds.X, y0 + i * one.Height, Bounds.Width, one.Height), font, format, brush)
+                Next
+            End If
+            g.Restore(state)
         End Using
     End Sub
+
+    Private Sub DrawStyledLine(ByVal g As Graphics, ByVal line As String, ByVal box As RectangleF, ByVal font As Font, ByVal format As StringFormat, ByVal brush As Brush)
+        If line.Length = 0 Then Return
+        Dim offset = Math.Max(1.0F, FontSize / 12)
+        Dim shifted = Function(dx As Single, dy As Single) New RectangleF(box.X + dx, box.Y + dy, box.Width, box.Height)
+        Select Case Style
+            Case 1, 3
+                If Style = 3 Then PutString(g, line, font, Brushes.Gray, shifted(offset, offset), format)
+                Using path = TextPath(line, font, box, format), pen As New Pen(Drawing.Color.FromArgb(Color), Math.Max(0.5F, FontSize / 30))
+                    If Style = 3 Then g.FillPath(Brushes.White, path)
+                    g.DrawPath(pen, path)
+                End Using
+            Case 2
+                PutString(g, line, font, Brushes.Gray, shifted(offset, offset), format)
+                PutString(g, line, font, brush, box, format)
+            Case 4, 5
+                Dim sign = If(Style = 4, 1, -1)
+                PutString(g, line, font, Brushes.White, shifted(-offset * sign, -offset * sign), format)
+                PutString(g, line, font, Brushes.DimGray, shifted(offset * sign, offset * sign), format)
+                PutString(g, line, font, Brushes.Silver, box, format)
+            Case 6
+                For depth = CInt(offset * 3) To 1 Step -1
+                    PutString(g, line, font, Brushes.DimGray, shifted(depth, depth), format)
+                Next
+                PutString(g, line, font, brush, box, format)
+            Case Else
+                PutString(g, line, font, brush, box, format)
+        End Select
+    End Sub
+    ''' <summary>
+    ''' One line of text. On a bitmap or the screen glyph widths are rounded to the pixels, so a
+    ''' line that comes out wider than it was measured is narrowed to its measured width.
+    ''' </summary>
+    Private Shared Sub PutString(ByVal g As Graphics, ByVal line As String, ByVal font As Font, ByVal brush As Brush, ByVal box As RectangleF, ByVal format As StringFormat)
+        Dim wanted = VB2008Print.LineWidth(line, font, format)
+        Dim shown = If(g.PageUnit = GraphicsUnit.Point, 0, g.MeasureString(line, font, 100000, format).Width)
+        If shown <= wanted Then
+            g.DrawString(line, font, brush, box, format)
+            Return
+        End If
+        Dim left = box.X + (box.Width - wanted) * CInt(format.Alignment) / 2
+        Dim state = g.Save()
+        g.TranslateTransform(left, 0)
+        g.ScaleTransform(wanted / shown, 1)
+        Using near = CType(format.Clone(), StringFormat)
+            near.Alignment = StringAlignment.Near
+            g.DrawString(line, font, brush, New RectangleF(0, box.Y, shown + 1, box.Height), near)
+        End Using
+        g.Restore(state)
+    End Sub
+
+    ''' <summary>
+    ''' The outlines of one line of text in a box, aligned as the format says. They are set from
+    ''' a point, as libgdiplus leaves out a line that is taller than its layout box.
+    ''' </summary>
+    Private Shared Function TextPath(ByVal line As String, ByVal font As Font, ByVal box As RectangleF, ByVal format As StringFormat) As GraphicsPath
+        Dim path As New GraphicsPath()
+        Using near = CType(format.Clone(), StringFormat)
+            near.Alignment = StringAlignment.Near
+            Dim x = box.X + (box.Width - VB2008Print.LineWidth(line, font, near)) * CInt(format.Alignment) / 2
+            path.AddString(line, font.FontFamily, font.Style, font.Size, New PointF(x, box.Y), near)
+        End Using
+        Return path
+    End Function
+
 End Class
 
 ''' <summary>A whole document in its text form (XML), as saved and opened by the preview's toolbar.</summary>

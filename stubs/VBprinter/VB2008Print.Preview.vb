@@ -9,7 +9,7 @@ Partial Public Class VB2008Print
     Private ReadOnly view As New PageView With {.Dock = DockStyle.Fill, .BackColor = SystemColors.AppWorkspace}
     Private ReadOnly pageLabel As New ToolStripLabel()
     Private ReadOnly printButton, setupButton, saveButton, openButton, imageButton, pdfButton As ToolStripButton
-    Private backgroundImage As Image
+    Friend backgroundImage As Image
     ''' <summary>True when the pages come from the PrintDocument event, so they can be built again.</summary>
     Private builtByEvent As Boolean
     ''' <summary>The page shown in the view, counted from 0.</summary>
@@ -102,24 +102,50 @@ Partial Public Class VB2008Print
         RaiseEvent EndPreView()
     End Sub
 
-    ''' <summary>Sends the pages to the printer (the system's default), after the print dialog when asked.</summary>
+    ''' <summary>
+    ''' Sends the pages to the printer (the system's default), after the print dialog when asked.
+    ''' Pages of one paper go as one job; where the paper changes a new job starts, as Mono's
+    ''' printing keeps one paper for a whole job.
+    ''' </summary>
     Friend Sub PrintPages(ByVal showDialog As Boolean)
-        Using document = MakePrintDocument()
-            If Not IsShowPrintStatusDialog Then document.PrintController = New StandardPrintController()
-            If showDialog Then
-                Using dialog As New PrintDialog With {.Document = document, .UseEXDialog = IsUseAPIprintDialog}
-                    If dialog.ShowDialog() <> DialogResult.OK Then Return
-                End Using
-            End If
-            document.Print()
-        End Using
+        Dim settings As PrinterSettings = Nothing
+        Dim first = 0
+        While first < Pages.Count
+            Dim count = 1
+            While first + count < Pages.Count AndAlso SamePaper(Pages(first), Pages(first + count))
+                count += 1
+            End While
+            Using document = MakePrintDocument(first, count)
+                If Not IsShowPrintStatusDialog Then document.PrintController = New StandardPrintController()
+                If settings IsNot Nothing Then
+                    document.PrinterSettings = settings
+                ElseIf showDialog Then
+                    Using dialog As New PrintDialog With {.Document = document, .UseEXDialog = IsUseAPIprintDialog}
+                        If dialog.ShowDialog() <> DialogResult.OK Then Return
+                    End Using
+                End If
+                settings = document.PrinterSettings
+                document.Print()
+            End Using
+            first += count
+        End While
         RaiseEvent EndPrintToPrinter()
     End Sub
 
-    Friend Function MakePrintDocument() As Printing.PrintDocument
+    Private Shared Function SamePaper(ByVal a As DocPage, ByVal b As DocPage) As Boolean
+        Return a.Width = b.Width AndAlso a.Height = b.Height AndAlso a.Landscape = b.Landscape
+    End Function
+
+    ''' <summary>A print job of count pages from first (all pages when count is left out), on the paper of the first.</summary>
+    Friend Function MakePrintDocument(Optional ByVal first As Integer = 0, Optional ByVal count As Integer = -1) As Printing.PrintDocument
         Dim document As New Printing.PrintDocument With {.DocumentName = DocumentName}
-        Dim n = 0
-        AddHandler document.BeginPrint, Sub() n = 0
+        If count < 0 Then count = Pages.Count - first
+        If first < Pages.Count Then
+            document.DefaultPageSettings.PaperSize = Pages(first).ToPaperSize()
+            document.DefaultPageSettings.Landscape = Pages(first).Landscape
+        End If
+        Dim n = first
+        AddHandler document.BeginPrint, Sub() n = first
         AddHandler document.QueryPageSettings,
             Sub(sender, e)
                 Dim page = Pages(n)
@@ -128,11 +154,15 @@ Partial Public Class VB2008Print
             End Sub
         AddHandler document.PrintPage,
             Sub(sender, e)
-                HundredthsOfAnInch(e.Graphics, 1)
+                ' A printer's Graphics counts in points here: Mono's PostScript printing sets text
+                ' in its place and size only in that unit. Mono hands the same Graphics to every page.
+                e.Graphics.PageUnit = GraphicsUnit.Point
+                e.Graphics.ResetTransform()
+                e.Graphics.ScaleTransform(0.72F, 0.72F)
                 e.Graphics.TranslateTransform(-e.PageSettings.HardMarginX, -e.PageSettings.HardMarginY)
                 RenderPage(e.Graphics, Pages(n))
                 n += 1
-                e.HasMorePages = n < Pages.Count
+                e.HasMorePages = n < first + count
             End Sub
         Return document
     End Function
@@ -183,15 +213,23 @@ Partial Public Class VB2008Print
         End Using
     End Sub
 
-    ''' <summary>The pages printed to a PDF file through the PDF printer.</summary>
+    ''' <summary>The pages as a PDF file, each drawn at 200 dpi on a PDF page of its own paper.</summary>
     Private Sub SaveAsPdf()
         Using dialog As New SaveFileDialog With {.Filter = "PDF文件|*.pdf"}
             If dialog.ShowDialog() <> DialogResult.OK Then Return
-            Using document = MakePrintDocument()
-                document.PrintController = New StandardPrintController()
-                document.PrinterSettings.PrintToFile = True
-                document.PrinterSettings.PrintFileName = dialog.FileName
-                document.Print()
+            Using pdf As New PdfSharp.Pdf.PdfDocument()
+                For Each page In Pages
+                    Dim sheet = pdf.AddPage()
+                    sheet.Width = PdfSharp.Drawing.XUnit.FromPoint(page.Width * 0.72)
+                    sheet.Height = PdfSharp.Drawing.XUnit.FromPoint(page.Height * 0.72)
+                    Using picture = PageImage(page, 200), stream As New MemoryStream()
+                        picture.Save(stream, Imaging.ImageFormat.Png)
+                        Using gfx = PdfSharp.Drawing.XGraphics.FromPdfPage(sheet), image = PdfSharp.Drawing.XImage.FromStream(stream)
+                            gfx.DrawImage(image, 0, 0, sheet.Width.Point, sheet.Height.Point)
+                        End Using
+                    End Using
+                Next
+                pdf.Save(dialog.FileName)
             End Using
         End Using
     End Sub
@@ -214,6 +252,7 @@ Partial Public Class VB2008Print
         g.SmoothingMode = If(UseAntiAlias, SmoothingMode.AntiAlias, SmoothingMode.Default)
         g.TextRenderingHint = System.Drawing.Text.TextRenderingHint.AntiAlias
         If backgroundImage IsNot Nothing Then g.DrawImage(backgroundImage, 0, 0, page.Width, page.Height)
+        If Not String.IsNullOrEmpty(WaterMarkText) Then DrawWaterMark(g, page)
         For Each item In page.Items
             item.Draw(g, baseTransform)
         Next
@@ -223,7 +262,6 @@ Partial Public Class VB2008Print
                 g.DrawRectangle(pen, Rectangle.Round(page.PrintArea()))
             End Using
         End If
-        If Not String.IsNullOrEmpty(WaterMarkText) Then DrawWaterMark(g, page)
         If IsDrawZDX Then DrawBindingLine(g, page)
     End Sub
 
@@ -247,20 +285,15 @@ Partial Public Class VB2008Print
         Dim margin = {page.MarginLeft, page.MarginTop, page.MarginRight, page.MarginBottom}(ZDXType)
         Dim distance = If(ZDXPosition > 0, ZDXPosition * UnitScale, margin / 2)
         Dim at = If(ZDXType = TheZDXTYPE.靠右边装订, page.Width - distance, If(ZDXType = TheZDXTYPE.靠下边装订, page.Height - distance, distance))
-        Using pen As New Pen(ZDXLinecoLor, 1) With {.DashStyle = ZDXLineStyle}, brush As New SolidBrush(ZDXTextColor), format As New StringFormat With {.Alignment = StringAlignment.Center, .LineAlignment = StringAlignment.Center}, font = WorldFont(ZDXFont)
-            If along Then
-                g.DrawLine(pen, at, 0, at, page.Height)
-                format.FormatFlags = StringFormatFlags.DirectionVertical
-                Dim size = g.MeasureString(ZDXText, font, 10000, format)
-                g.FillRectangle(Brushes.White, at - size.Width / 2, (page.Height - size.Height) / 2, size.Width, size.Height)
-                g.DrawString(ZDXText, font, brush, at, page.Height / 2, format)
-            Else
-                g.DrawLine(pen, 0, at, page.Width, at)
-                Dim size = g.MeasureString(ZDXText, font)
-                g.FillRectangle(Brushes.White, (page.Width - size.Width) / 2, at - size.Height / 2, size.Width, size.Height)
-                g.DrawString(ZDXText, font, brush, page.Width / 2, at, format)
-            End If
+        Using pen As New Pen(ZDXLinecoLor, 1) With {.DashStyle = ZDXLineStyle}
+            If along Then g.DrawLine(pen, at, 0, at, page.Height) Else g.DrawLine(pen, 0, at, page.Width, at)
         End Using
+        ' The text stands across the line's middle on a white ground, one character a line beside the paper's side.
+        Dim size = MeasureAbs(ZDXText, ZDXFont, 0, along)
+        Dim box = If(along, New RectangleF(at - size.Width / 2, (page.Height - size.Height) / 2, size.Width, size.Height), New RectangleF((page.Width - size.Width) / 2, at - size.Height / 2, size.Width, size.Height))
+        g.FillRectangle(Brushes.White, box)
+        Dim text = TextItem(ZDXText, box, ZDXFont, ZDXTextColor, StringAlignment.Center, StringAlignment.Center, 0, along)
+        text.Draw(g, g.Transform)
     End Sub
 
     ''' <summary>An image behind every page, or none when given "".</summary>

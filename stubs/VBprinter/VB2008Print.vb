@@ -353,7 +353,57 @@ Partial Public Class VB2008Print
 
     ''' <summary>The font sized in hundredths of an inch, for Graphics set up by HundredthsOfAnInch.</summary>
     Friend Shared Function WorldFont(ByVal font As Font) As Font
-        Return New Font(font.FontFamily, font.SizeInPoints * 100 / 72, font.Style, GraphicsUnit.World)
+        Return New Font(PrintFamily(font), font.SizeInPoints * 100 / 72, font.Style, GraphicsUnit.World)
+    End Function
+
+    ''' <summary>
+    ''' The installed family a font prints in. A Chinese family that is not installed (宋体, 楷体,
+    ''' 黑体 ...; Mono would put a Latin font with wider digits and taller lines in its place) is
+    ''' set in a Chinese font of like metrics: a 黑 (sans) family in WenQuanYi Zen Hei, the others
+    ''' in AR PL SungtiL GB, whose lines are one em high as in 宋体.
+    ''' </summary>
+    Friend Shared Function PrintFamily(ByVal font As Font) As String
+        Dim asked = If(font.OriginalFontName, font.Name)
+        If asked = font.Name Then Return font.Name
+        If {"黑", "SimHei", "YaHei"}.Any(Function(n) asked.Contains(n)) Then Return "WenQuanYi Zen Hei"
+        If asked.Any(Function(c) AscW(c) > 127) OrElse {"SimSun", "KaiTi", "FangSong", "LiSu"}.Any(Function(n) asked.Contains(n)) Then Return "AR PL SungtiL GB"
+        Return font.Name
+    End Function
+
+    ''' <summary>The size of one Chinese character of a world font: the height of every line of it.</summary>
+    Friend Shared Function LineSize(ByVal world As Font) As SizeF
+        Return Measurer.MeasureString("国", world, 100000, StringFormat.GenericTypographic)
+    End Function
+
+    ''' <summary>The width of one line of text in a world font, in hundredths of an inch.</summary>
+    Friend Shared Function LineWidth(ByVal line As String, ByVal world As Font, ByVal format As StringFormat) As Single
+        Return Measurer.MeasureString(line, world, 100000, format).Width
+    End Function
+
+    ''' <summary>
+    ''' The lines text is set in when wrapped at width (0: only at its line breaks), broken where
+    ''' the measuring Graphics breaks them, so that a page shows the lines it was laid out with.
+    ''' </summary>
+    Friend Shared Function BreakLines(ByVal text As String, ByVal world As Font, ByVal width As Single) As List(Of String)
+        Dim lines As New List(Of String)
+        Dim oneLine = LineSize(world).Height * 1.5F
+        Using format = New PageItem().GetFormat()
+            format.FormatFlags = format.FormatFlags Or StringFormatFlags.LineLimit
+            For Each paragraph In text.Replace(vbCrLf, vbLf).Replace(vbCr, vbLf).Split(CChar(vbLf))
+                Do
+                    Dim fitted, filled As Integer
+                    If width > 0 AndAlso paragraph.Length > 0 Then Measurer.MeasureString(paragraph, world, New SizeF(width, oneLine), format, fitted, filled)
+                    If width <= 0 OrElse fitted >= paragraph.Length Then
+                        lines.Add(paragraph)
+                        Exit Do
+                    End If
+                    fitted = Math.Max(fitted, 1)
+                    lines.Add(paragraph.Substring(0, fitted).TrimEnd(" "c))
+                    paragraph = paragraph.Substring(fitted).TrimStart(" "c)
+                Loop While paragraph.Length > 0
+            Next
+        End Using
+        Return lines
     End Function
 
     Friend Sub AddItem(ByVal item As PageItem)
@@ -420,6 +470,8 @@ Partial Public Class VB2008Print
         Dim u = UnitScale
         Dim boxWidth = If(width > 0, width, Math.Max(PaperPrintWidth - Currentx, 1))
         Dim size = MeasureAbs(text, font, boxWidth * u, vertical)
+        ' Without a width, text that fits the rest of the line stands in a box of its own width.
+        If width <= 0 AndAlso Not vertical AndAlso MeasureAbs(text, font, 0).Width < boxWidth * u Then boxWidth = (size.Width + 1) / u
         Dim boxHeight = If(height > 0, height, size.Height / u)
         Do
             MakeRoom(boxHeight)
@@ -639,7 +691,7 @@ Partial Public Class VB2008Print
 
     Private Sub AddPath(ByVal pen As Pen, ByVal path As GraphicsPath)
         Dim item = PathItem(ItemKind.Path, path)
-        item.SetPen(pen, UnitScale)
+        item.SetPen(pen, UnitScale, New PointF(CurrentPage.MarginLeft, CurrentPage.MarginTop))
         AddItem(item)
     End Sub
 
