@@ -129,7 +129,9 @@ Partial Public Class VB2008Print
             End Using
             first += count
         End While
-        RaiseEvent EndPrintToPrinter()
+        ' On a form the event comes from the message loop, so that a form printing while it
+        ' loads can close itself from it (Mono disposes a form closed in its Load at once).
+        If IsHandleCreated Then BeginInvoke(Sub() RaiseEvent EndPrintToPrinter()) Else RaiseEvent EndPrintToPrinter()
     End Sub
 
     Private Shared Function SamePaper(ByVal a As DocPage, ByVal b As DocPage) As Boolean
@@ -141,17 +143,14 @@ Partial Public Class VB2008Print
         Dim document As New Printing.PrintDocument With {.DocumentName = DocumentName}
         If count < 0 Then count = Pages.Count - first
         If first < Pages.Count Then
-            document.DefaultPageSettings.PaperSize = Pages(first).ToPaperSize()
-            document.DefaultPageSettings.Landscape = Pages(first).Landscape
+            ' A landscape page goes as paper of its own shape: Mono's landscape option makes the
+            ' printing system turn every page after the first back upright.
+            Dim page = Pages(first)
+            document.DefaultPageSettings.PaperSize = If(page.Landscape, New PaperSize(page.PaperName, CInt(page.Width), CInt(page.Height)), page.ToPaperSize())
+            document.DefaultPageSettings.Landscape = False
         End If
         Dim n = first
         AddHandler document.BeginPrint, Sub() n = first
-        AddHandler document.QueryPageSettings,
-            Sub(sender, e)
-                Dim page = Pages(n)
-                e.PageSettings.PaperSize = page.ToPaperSize()
-                e.PageSettings.Landscape = page.Landscape
-            End Sub
         AddHandler document.PrintPage,
             Sub(sender, e)
                 ' A printer's Graphics counts in points here: Mono's PostScript printing sets text
