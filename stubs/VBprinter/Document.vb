@@ -337,9 +337,11 @@ Public Class DocumentData
     Public Pages As New List(Of DocPage)
 
     Friend Function ToText() As String
-        Using writer As New StringWriter()
+        ' Line breaks in texts are written as character references, so that they read back as they were.
+        Using writer As New StringWriter(), output = System.Xml.XmlWriter.Create(writer, New System.Xml.XmlWriterSettings With {.Indent = True, .NewLineHandling = System.Xml.NewLineHandling.Entitize})
             Dim serializer As New XmlSerializer(GetType(DocumentData))
-            serializer.Serialize(writer, Me)
+            serializer.Serialize(output, Me)
+            output.Flush()
             Return writer.ToString()
         End Using
     End Function

@@ -271,16 +271,23 @@ Partial Public Class VB2008Print
         Return item
     End Function
 
+    ''' <summary>The title, then the tree down to the given level (0: all levels).</summary>
     Public Sub PrintTreeView(ByVal tree As TreeView, ByVal title As String, Optional ByVal levels As Integer = 0)
-        PrintTreeView(tree, title, New Font("黑体", 16, FontStyle.Bold), Color.Black, levels)
+        If Not String.IsNullOrEmpty(title) Then DrawTitle(title, New Font("黑体", 16, FontStyle.Bold), Color.Black)
+        PutTree(tree, levels)
+    End Sub
+
+    ''' <summary>The title in its font, colour and text style (0-6), then the whole tree.</summary>
+    Public Sub PrintTreeView(ByVal tree As TreeView, ByVal title As String, ByVal titleFont As Font, ByVal titleColor As Color, Optional ByVal titleStyle As Integer = 0)
+        If Not String.IsNullOrEmpty(title) Then DrawTitle(title, titleFont, titleColor, titleStyle)
+        PutTree(tree, 0)
     End Sub
 
     ''' <summary>
-    ''' The title, then every node of the tree (down to the given level; 0: all levels), a line
-    ''' each, indented by its level, with its check box, icon, font and colours as the tree shows them.
+    ''' The nodes of the tree down to the given level (0: all), a line each, indented by level,
+    ''' with their check boxes, icons, fonts and colours as the tree shows them.
     ''' </summary>
-    Public Sub PrintTreeView(ByVal tree As TreeView, ByVal title As String, ByVal titleFont As Font, ByVal titleColor As Color, Optional ByVal levels As Integer = 0)
-        If Not String.IsNullOrEmpty(title) Then DrawTitle(title, titleFont, titleColor)
+    Private Sub PutTree(ByVal tree As TreeView, ByVal levels As Integer)
         Dim u = UnitScale
         For Each node In AllNodes(tree.Nodes)
             If levels > 0 AndAlso node.Level >= levels Then Continue For
