@@ -7,8 +7,9 @@ Partial Public Class VB2008Print
 
     ''' <summary>
     ''' The unit of every position, size and margin the caller passes or reads: Millimeter counts
-    ''' tenths of a millimetre (the forms' 1/100厘米); Pixel and Inch count the dots of a 300-dpi
-    ''' printer (the layouts the program draws in them need a unit of that size).
+    ''' tenths of a millimetre (the forms' 1/100厘米); Pixel counts the dots of a 254-dpi page, the
+    ''' same size (Form12's and Form21's layouts fit their fonts only at that size); Inch counts the
+    ''' dots of a 300-dpi printer (rotate's boxes and pictures fit A4 at that size).
     ''' </summary>
     Public Enum PageExportUnit
         Millimeter = 0
@@ -123,7 +124,7 @@ Partial Public Class VB2008Print
     ''' <summary>Hundredths of an inch in one unit of PageUnits.</summary>
     Friend ReadOnly Property UnitScale As Single
         Get
-            Return If(PageUnits = PageExportUnit.Millimeter, 100 / 254.0F, 100 / 300.0F)
+            Return If(PageUnits = PageExportUnit.Inch, 100 / 300.0F, 100 / 254.0F)
         End Get
     End Property
 
