@@ -36,7 +36,7 @@ Public Class DGVprint
     Public Property Alignment As StringAlignment = StringAlignment.Center
     Public Property AutoFormat As Boolean = True
     Public Property AutoResizeRowHeight As Boolean = True
-    Public Property AutoWrap As Boolean
+    Public Property AutoWrap As Boolean = True
     Public Property Border As String = "1111"
     Public Property CanEditPrintSettings As Boolean = True
     Public Property Columns As Integer = 2
