@@ -166,15 +166,16 @@ Public Class DGVprint
 
     ''' <summary>
     ''' Prints the grid as shown (with headerTree over its columns; a text given titles the table
-    ''' instead of MainTitle), in a preview window titled WindowTitle or at once. With
+    ''' instead of MainTitle), in a preview window titled WindowTitle or at once on the default
+    ''' printer (PrinterName is not used: every caller leaves it empty). With
     ''' showSettingsDialog the settings screen comes first: Cancel prints nothing, OK keeps the
     ''' choices on this component, as every property set in code stays for later prints.
     ''' </summary>
     Public Sub Print(ByVal source As DataGridView, ByVal showSettingsDialog As Boolean, Optional ByVal text As String = "", Optional ByVal headerTree As TreeView = Nothing)
         If showSettingsDialog AndAlso Not EditSettings() Then Return
-        Using doc As New VB2008Print
+        Using doc As New VB2008Print With {.IsImmediatePrintNotPreview = IsImmediatePrint, .IsImmediatePrintNotPreviewShowPrintDialog = IsImmediatePrintShowPrintDialog}
             Build(doc, source, headerTree, text)
-            If IsImmediatePrint Then PrintNow(doc, IsImmediatePrintShowPrintDialog) Else doc.EndDoc(WindowTitle)
+            doc.EndDoc(WindowTitle)
         End Using
     End Sub
 
@@ -330,42 +331,16 @@ Public Class DGVprint
         Return New PaperSize(If(String.IsNullOrEmpty(PaperName), "自定义纸张", PaperName), CInt(PaperWidth / 25.4D * 100), CInt(PaperHeight / 25.4D * 100))
     End Function
 
-    ''' <summary>What this component's properties ask of the table layout; lengths in doc's unit.</summary>
-    Friend Function MakeTableOptions(ByVal doc As VB2008Print, ByVal headerTree As TreeView, Optional ByVal title As String = "") As TableOptions
+    ''' <summary>What this component's properties ask of the table layout, with lengths in doc's
+    ''' unit (its own are tenths of a millimetre) and a given title in place of MainTitle.</summary>
+    Private Function MakeTableOptions(ByVal doc As VB2008Print, ByVal headerTree As TreeView, ByVal title As String) As TableOptions
+        Dim options = TableOptions.FromSettings(Me)
         Dim inUnits = Function(tenthsOfMm As Single) tenthsOfMm * 100 / 254.0F / doc.UnitScale
-        Dim options As New TableOptions With {
-            .Kind = CType(PrintType, TableKind),
-            .Title = If(String.IsNullOrEmpty(title), If(MainTitle, ""), title), .TitleFont = MainTitleFont, .TitleStyle = TitleTextStyle, .TitleAlign = Alignment,
-            .SubTitle = If(SubTitle, ""), .SubTitleFont = SubTitleFont, .SubTitleStyle = SubTitleStyle,
-            .Border = If(String.IsNullOrEmpty(Border), "1111", Border),
-            .HeaderFont = TableHeaderFont, .HeaderTexts = {If(TableHeaderLeft, ""), If(TableHeaderMiddle, ""), If(TableHeaderRight, "")},
-            .HeaderAligns = {TableTopLeftTitleAlign, TableTopMiddleTitleAlign, TableTopRightTitleAlign},
-            .FooterFont = TableFooterFont, .FooterTexts = {If(TableFooterLeft, ""), If(TableFooterMiddle, ""), If(TableFooterRight, "")},
-            .FooterAligns = {TableBottomLeftTitleAlign, TableBottomMiddleTitleAlign, TableBottomRightTitleAlign},
-            .SumColumns = If(SumColumns, ""), .SumFont = SumFont, .SumAlign = SumNumberAlign,
-            .AddRowNumbers = IsAddRowID, .RestartNumbersPerGroup = IsGroupNewRowID, .GroupColumn = If(GroupColumn, ""),
-            .SortColumn = If(SortColumn, ""), .SortDirection = SortMode, .NewPagePerGroup = GroupNewPage,
-            .HeaderRowEveryPage = PrintTitlePerPage, .PrintBackColor = PrintBackColor, .ZoomToPaperWidth = ZoomToPaperWidth, .HeaderTree = headerTree,
-            .Columns = Columns, .ColumnSpace = inUnits(ColumnSpace), .LastPageAcross = LastPageMode,
-            .FixedCols = FixedCols, .LineSpace = inUnits(LineSpace), .PrintZero = PrintZero, .Width = doc.PaperPrintWidth}
-        If Not SumForeColor.IsEmpty Then options.SumForeColor = SumForeColor
-        If Not SumBackColor.IsEmpty Then options.SumBackColor = SumBackColor
+        options.ColumnSpace = inUnits(ColumnSpace)
+        options.LineSpace = inUnits(LineSpace)
+        options.HeaderTree = headerTree
+        If Not String.IsNullOrEmpty(title) Then options.Title = title
         Return options
     End Function
-
-    ''' <summary>Prints doc's pages at once, on PrinterName (else the default printer), after the
-    ''' print dialog when showDialog.</summary>
-    Friend Sub PrintNow(ByVal doc As VB2008Print, ByVal showDialog As Boolean)
-        Using document = doc.MakePrintDocument()
-            document.PrintController = New StandardPrintController()
-            If Not String.IsNullOrEmpty(PrinterName) Then document.PrinterSettings.PrinterName = PrinterName
-            If showDialog Then
-                Using dialog As New PrintDialog With {.Document = document, .UseEXDialog = IsUseAPIprintDialog}
-                    If dialog.ShowDialog() <> DialogResult.OK Then Return
-                End Using
-            End If
-            document.Print()
-        End Using
-    End Sub
 
 End Class

@@ -58,7 +58,9 @@ Public Class SimpleReport
         Using doc As New VB2008Print With {.Dock = DockStyle.Fill}
             If IsImmediatePrint Then
                 settings.Build(doc, grid, scheme.Tree, "")
-                settings.PrintNow(doc, IsImmediatePrintShowPrintDialog)
+                doc.IsImmediatePrintNotPreview = True
+                doc.IsImmediatePrintNotPreviewShowPrintDialog = IsImmediatePrintShowPrintDialog
+                doc.EndDoc()
             Else
                 Using window As New Form With {.Text = settings.WindowTitle, .Size = New Size(900, 760), .StartPosition = FormStartPosition.CenterScreen}
                     Dim bar As New ToolStrip With {.Dock = DockStyle.Top, .GripStyle = ToolStripGripStyle.Hidden}
