@@ -1,10 +1,10 @@
-Imports System.IO
-Imports System.Xml
-
 ' Stand-in for the outside print library VBprinter: its report component SimpleReport, written
 ' from the calls the program makes on it. A report prints its grid as a DGVprint would, with the
 ' settings of a scheme (.yp file or template string): the DGVprint settings, and optionally a
 ' header tree of its own over the grid's columns, in the plain XML text of ReportScheme.
+Imports System.IO
+Imports System.Xml
+
 Public Class SimpleReport
 
     Private grid As DataGridView
