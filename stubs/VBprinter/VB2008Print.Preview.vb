@@ -251,11 +251,11 @@ Partial Public Class VB2008Print
         g.SmoothingMode = If(UseAntiAlias, SmoothingMode.AntiAlias, SmoothingMode.Default)
         g.TextRenderingHint = System.Drawing.Text.TextRenderingHint.AntiAlias
         If backgroundImage IsNot Nothing Then g.DrawImage(backgroundImage, 0, 0, page.Width, page.Height)
-        If Not String.IsNullOrEmpty(WaterMarkText) Then DrawWaterMark(g, page)
         For Each item In page.Items
             item.Draw(g, baseTransform)
         Next
         g.Transform = baseTransform
+        If Not String.IsNullOrEmpty(WaterMarkText) Then DrawWaterMark(g, page)
         If IsDrawmargin Then
             Using pen As New Pen(Color.Gray, 0.5F) With {.DashStyle = DashStyle.Dot}
                 g.DrawRectangle(pen, Rectangle.Round(page.PrintArea()))
@@ -264,7 +264,7 @@ Partial Public Class VB2008Print
         If IsDrawZDX Then DrawBindingLine(g, page)
     End Sub
 
-    ''' <summary>The watermark across the middle of the page, slanted unless WaterMarkLandscape.</summary>
+    ''' <summary>The watermark over the middle of the page, as opaque as WaterMarkOpacity, slanted unless WaterMarkLandscape.</summary>
     Private Sub DrawWaterMark(ByVal g As Graphics, ByVal page As DocPage)
         Dim keep = g.Transform
         g.TranslateTransform(page.Width / 2, page.Height / 2)
