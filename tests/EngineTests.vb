@@ -161,6 +161,11 @@ Public Class EngineTests
                        Assert.Equal(If(withDialog, 1, 0), dialogs.Count)
                        Assert.Equal(Enumerable.Repeat("117 x 83", pages.Count), pdf.Item1)
                        Assert.Contains("第" & pages.Count & "页", pdf.Item2)
+                       ' Form11 closes itself from the message loop once printing has ended.
+                       Dim waited = Stopwatch.StartNew()
+                       While Application.OpenForms.OfType(Of test.Form11)().Any() AndAlso waited.Elapsed.TotalSeconds < 10
+                           Application.DoEvents()
+                       End While
                        Assert.DoesNotContain(Application.OpenForms.Cast(Of Form)(), Function(f) TypeOf f Is test.Form11)
                    Next
                    form.Close()
