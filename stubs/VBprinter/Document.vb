@@ -1,4 +1,4 @@
-Imports System.IO
+﻿Imports System.IO
 Imports System.Xml.Serialization
 
 ' Stand-in for the outside print library VBprinter: the document behind every print type of this
@@ -243,7 +243,10 @@ Public Class PageItem
             Dim place = Function(room As Single, used As Single, align As StringAlignment) (room - used) * CInt(align) / 2
             Dim state = g.Save()
             Dim slack = Bounds.Width * 0.04F + 2
-            g.SetClip(New RectangleF(Bounds.X - slack, Bounds.Y - one.Height / 5, Bounds.Width + 2 * slack, Bounds.Height + one.Height * 2 / 5), CombineMode.Replace)
+            ' Text that does not fit its box (a cell too small for it) is cut at the box, from its first line, not run over its neighbours.
+            Dim lines = If(Vertical, New List(Of String), VB2008Print.BreakLines(Text, font, If(NoWrap, 0, Bounds.Width)))
+            Dim tall = lines.Count * one.Height > Bounds.Height + one.Height / 2
+            If tall OrElse lines.Any(Function(l) VB2008Print.LineWidth(l, font, format) > Bounds.Width + slack) Then g.SetClip(Bounds, CombineMode.Replace) Else g.SetClip(New RectangleF(Bounds.X - slack, Bounds.Y - one.Height / 5, Bounds.Width + 2 * slack, Bounds.Height + one.Height * 2 / 5), CombineMode.Replace)
             If Vertical Then
                 Dim chars = Text.Replace(vbCr, "").Replace(vbLf, "")
                 Dim perColumn = Math.Max(1, CInt(Math.Floor((Bounds.Height + 1) / one.Height)))
@@ -256,8 +259,7 @@ Public Class PageItem
                     DrawStyledLine(g, chars(k), box, font, format, brush)
                 Next
             Else
-                Dim lines = VB2008Print.BreakLines(Text, font, If(NoWrap, 0, Bounds.Width))
-                Dim y0 = Bounds.Y + place(Bounds.Height, lines.Count * one.Height, LineAlignment)
+                Dim y0 = Bounds.Y + If(tall, 0, place(Bounds.Height, lines.Count * one.Height, LineAlignment))
                 For i = 0 To lines.Count - 1
                     DrawStyledLine(g, lines(i), New RectangleF(Bounds.X, y0 + i * one.Height, Bounds.Width, one.Height), font, format, brush)
                 Next
