@@ -54,7 +54,8 @@ Public Class Chartlet
     ''' <summary>Draws title, legend and the chart (axes with the unit, or one pie per series) inside rect.</summary>
     Public Sub Render(ByVal graphics As Graphics, ByVal rect As Rectangle)
         Dim g = graphics, state = g.Save()
-        Dim fs = Math.Max(9.0F, Math.Min(16.0F, rect.Height / 16.0F))
+        ' Sizes in screen pixels, drawn as large on a finer Graphics (a 300-dpi page picture).
+        Dim fs = Math.Max(9.0F, Math.Min(16.0F, rect.Height / 16.0F * 96 / g.DpiY)) * g.DpiY / 96
         Using f As New Font("宋体", fs, GraphicsUnit.Pixel), tf As New Font("黑体", fs * 1.4F, FontStyle.Bold, GraphicsUnit.Pixel)
             If Colorful Then
                 Using b As New LinearGradientBrush(rect, Color.FromArgb(225, 235, 250), Color.White, LinearGradientMode.Vertical)
