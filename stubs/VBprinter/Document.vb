@@ -257,6 +257,7 @@ Public Class PageItem
                 Next
             Else
                 Dim lines = VB2008Print.BreakLines(Text, font, If(NoWrap, 0, Bounds.Width))
+                If NoWrap AndAlso lines.Any(Function(l) VB2008Print.LineWidth(l, font, format) > Bounds.Width + slack) Then g.SetClip(New RectangleF(Bounds.X, Bounds.Y - one.Height / 5, Bounds.Width, Bounds.Height + one.Height * 2 / 5), CombineMode.Replace) ' text too wide for its box (a table cell) ends at the box
                 Dim y0 = Bounds.Y + place(Bounds.Height, lines.Count * one.Height, LineAlignment)
                 For i = 0 To lines.Count - 1
                     DrawStyledLine(g, lines(i), New RectangleF(Bounds.X, y0 + i * one.Height, Bounds.Width, one.Height), font, format, brush)
