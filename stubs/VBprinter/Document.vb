@@ -1,4 +1,4 @@
-﻿Imports System.IO
+Imports System.IO
 Imports System.Xml.Serialization
 
 ' Stand-in for the outside print library VBprinter: the document behind every print type of this
