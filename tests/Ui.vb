@@ -15,6 +15,8 @@ Friend Module Ui
     Private ReadOnly Worker As Thread = StartWorker()
 
     Private Function StartWorker() As Thread
+        ' Mono's file dialogs remember their last folder here, and hang when that folder is gone.
+        IO.File.Delete(IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), ".mono", "mwf_config"))
         Dim t As New Thread(Sub()
                                 Application.SetUnhandledExceptionMode(UnhandledExceptionMode.CatchException)
                                 AddHandler Application.ThreadException, Sub(sender, e) Caught.Add(e.Exception)
