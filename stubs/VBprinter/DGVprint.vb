@@ -166,14 +166,14 @@ Public Class DGVprint
 
     ''' <summary>
     ''' Prints the grid as shown (with headerTree over its columns; a text given titles the table
-    ''' instead of MainTitle), in a preview window titled WindowTitle or at once on the default
-    ''' printer (PrinterName is not used: every caller leaves it empty). With
+    ''' instead of MainTitle), in a preview window titled WindowTitle or at once on PrinterName
+    ''' (empty: the default printer). With
     ''' showSettingsDialog the settings screen comes first: Cancel prints nothing, OK keeps the
     ''' choices on this component, as every property set in code stays for later prints.
     ''' </summary>
     Public Sub Print(ByVal source As DataGridView, ByVal showSettingsDialog As Boolean, Optional ByVal text As String = "", Optional ByVal headerTree As TreeView = Nothing)
         If showSettingsDialog AndAlso Not EditSettings() Then Return
-        Using doc As New VB2008Print With {.IsImmediatePrintNotPreview = IsImmediatePrint, .IsImmediatePrintNotPreviewShowPrintDialog = IsImmediatePrintShowPrintDialog}
+        Using doc As New VB2008Print With {.IsImmediatePrintNotPreview = IsImmediatePrint, .IsImmediatePrintNotPreviewShowPrintDialog = IsImmediatePrintShowPrintDialog, .PrinterName = PrinterName}
             Build(doc, source, headerTree, text)
             doc.EndDoc(WindowTitle)
         End Using

@@ -12,6 +12,8 @@ Partial Public Class VB2008Print
     Friend backgroundImage As Image
     ''' <summary>True when the pages come from the PrintDocument event, so they can be built again.</summary>
     Private builtByEvent As Boolean
+    ''' <summary>The printer a print goes to (DGVprint's PrinterName); empty for the system's default.</summary>
+    Friend PrinterName As String = ""
     ''' <summary>The page shown in the view, counted from 0.</summary>
     Friend ShownIndex As Integer
 
@@ -141,6 +143,7 @@ Partial Public Class VB2008Print
     ''' <summary>A print job of count pages from first (all pages when count is left out), on the paper of the first.</summary>
     Friend Function MakePrintDocument(Optional ByVal first As Integer = 0, Optional ByVal count As Integer = -1) As Printing.PrintDocument
         Dim document As New Printing.PrintDocument With {.DocumentName = DocumentName}
+        If Not String.IsNullOrEmpty(PrinterName) Then document.PrinterSettings.PrinterName = PrinterName
         If count < 0 Then count = Pages.Count - first
         If first < Pages.Count Then
             ' A landscape page goes as paper of its own shape: Mono's landscape option makes the
