@@ -64,6 +64,8 @@ Friend Class TableOptions
     Public WrapText As Boolean = True
     ''' <summary>Rows grow to fit their text; otherwise they keep the grid's row heights.</summary>
     Public AutoRowHeight As Boolean = True
+    ''' <summary>The height of every data row, in hundredths of an inch (0: the grid's own heights).</summary>
+    Public RowHeight As Single
     ''' <summary>Fonts shrunk by the zoom keep at least this many points (0: no limit).</summary>
     Public MinFontSize As Single
     ''' <summary>Columns layout: the width of each column of table (0: the width shared out).</summary>
@@ -93,7 +95,7 @@ Friend Class TableOptions
             .HeaderRowEveryPage = s.PrintTitlePerPage, .PrintBackColor = s.PrintBackColor, .ZoomToPaperWidth = s.ZoomToPaperWidth,
             .Columns = Math.Max(1, s.Columns), .ColumnSpace = s.ColumnSpace, .LastPageAcross = s.LastPageMode, .FixedCols = s.FixedCols,
             .LineSpace = s.LineSpace, .PrintZero = s.PrintZero, .WrapText = s.AutoWrap, .AutoRowHeight = s.AutoResizeRowHeight,
-            .MinFontSize = s.MinFontSize, .FooterEveryPage = s.IsDrawTableFooterEveryPage}
+            .RowHeight = s.RowHeight * 100 / 254, .MinFontSize = s.MinFontSize, .FooterEveryPage = s.IsDrawTableFooterEveryPage}
         If Not s.SumForeColor.IsEmpty Then o.SumForeColor = s.SumForeColor
         If Not s.SumBackColor.IsEmpty Then o.SumBackColor = s.SumBackColor
         Select Case s.PrintType
@@ -421,7 +423,7 @@ Partial Public Class VB2008Print
                     Return grid.RowTemplate.Height * 100 / 96.0F * zoom
             End Select
             Dim row = grid.Rows(line.Row)
-            Dim h0 = row.Height * 100 / 96.0F * zoom
+            Dim h0 = If(o.RowHeight > 0, o.RowHeight, row.Height * 100 / 96.0F * zoom)
             If Not o.AutoRowHeight Then Return h0
             For i = 0 To cols.Count - 1
                 If cols(i) Is Nothing OrElse BlockAt(i, line.Row).Size <> New Size(1, 1) Then Continue For
