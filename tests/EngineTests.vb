@@ -384,6 +384,7 @@ Public Class EngineTests
                    Dim zydy = Preview(Ui.OpenThroughStartForm("zydy"))
                    Dim name = Path.Combine(Path.GetTempPath(), "engine-" & Guid.NewGuid().ToString("N"))
                    Answering(Sub() Press(zydy, "保存报表"), FileName(name & ".xml"))
+                   Xml.Linq.XDocument.Load(name & ".xml")
                    Dim other = Preview(Ui.OpenThroughStartForm("DrawCellTest"))
                    Answering(Sub() Press(other, "打开报表"), FileName(name & ".xml"))
                    Assert.Equal(Texts(zydy), Texts(other))
@@ -393,12 +394,16 @@ Public Class EngineTests
                    End Using
                    Answering(Sub() Press(zydy, "另存为PDF"), FileName(name & ".pdf"))
                    Assert.Equal({"83 x 117"}, ReadPdf(name & ".pdf").Item1)
-                   ' Page setup lays the embedded preview out again on the chosen paper.
+                   ' Page setup lays the embedded preview out again on the chosen paper and margins.
+                   Dim left = zydy.Pages(0).MarginLeft
                    Answering(Sub() Press(zydy, "页面设置"), Function(f)
                                                                 CType(All(f).First(Function(c) c.Name = "radio_landscape"), RadioButton).Checked = True
+                                                                Dim box = All(f).First(Function(c) c.Name = "textbox_left")
+                                                                box.Text = (2 * Double.Parse(box.Text)).ToString()
                                                                 Return PressOK(f)
                                                             End Function)
                    Assert.True(zydy.Pages(0).Width > zydy.Pages(0).Height)
+                   Assert.InRange(zydy.Pages(0).MarginLeft, 1.9 * left, 2.1 * left)
                    Dim pdf = Printed(Sub() Answering(Sub() Press(zydy, "打印"), AddressOf PressOK), "这是简历的结束行")
                    Assert.Equal(Enumerable.Repeat("117 x 83", zydy.Pages.Count), pdf.Item1)
                    For Each file In Directory.GetFiles(Path.GetTempPath(), Path.GetFileName(name) & "*")

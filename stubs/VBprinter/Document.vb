@@ -340,7 +340,7 @@ Public Class DocumentData
 
     Friend Function ToText() As String
         ' Line breaks in texts are written as character references, so that they read back as they were.
-        Using writer As New StringWriter(), output = System.Xml.XmlWriter.Create(writer, New System.Xml.XmlWriterSettings With {.Indent = True, .NewLineHandling = System.Xml.NewLineHandling.Entitize})
+        Using writer As New StringWriter(), output = System.Xml.XmlWriter.Create(writer, New System.Xml.XmlWriterSettings With {.OmitXmlDeclaration = True, .Indent = True, .NewLineHandling = System.Xml.NewLineHandling.Entitize})
             Dim serializer As New XmlSerializer(GetType(DocumentData))
             serializer.Serialize(output, Me)
             output.Flush()

@@ -174,12 +174,16 @@ Partial Public Class VB2008Print
     ''' laid out again with it.
     ''' </summary>
     Private Sub SetupPage()
-        Dim settings As New PageSettings With {.PaperSize = PaperSize, .Landscape = PaperLandscape}
+        Dim u = UnitScale, m = PaperMargins
+        Dim settings As New PageSettings With {.PaperSize = PaperSize, .Landscape = PaperLandscape,
+            .Margins = New Margins(CInt(m.Left * u), CInt(m.Right * u), CInt(m.Top * u), CInt(m.Bottom * u))}
         Using dialog As New PageSetupDialog With {.PageSettings = settings}
             If dialog.ShowDialog() <> DialogResult.OK Then Return
         End Using
         PaperSize = settings.PaperSize
         PaperLandscape = settings.Landscape
+        m = settings.Margins
+        PaperMargins = New Margins(CInt(m.Left / u), CInt(m.Right / u), CInt(m.Top / u), CInt(m.Bottom / u))
         If builtByEvent Then InvalidatePreview()
     End Sub
 
