@@ -76,6 +76,8 @@ Public Class ChartletTobmp
         ' Starts 10 px in and ends at the bitmap edge; for an 881x199 box the chart spans x
         ' 10..881, y 10..199.
         mychart.Render(g, New Rectangle(10, 10, PictureBox1.Width - 10, PictureBox1.Height - 10))
+        g.Dispose()
+        If PictureBox1.Image IsNot Nothing Then PictureBox1.Image.Dispose()
         PictureBox1.Image = bmp
         bmp = Nothing
 

@@ -71,19 +71,22 @@ Public Class ExportTest
             printObj.PaperWidth = 0 '纸张宽度（设置为0或者不设置则按表格宽度自动调节纸张宽度，否则按设置的值调节）
         End If
 
-        If RadioButton1.Checked Then
-            printObj.ExportDGV(d1, VBprinter.ExportDGV.ExportDGVType.Excel)
-        ElseIf RadioButton2.Checked Then
-            printObj.ExportDGV(d1, VBprinter.ExportDGV.ExportDGVType.PDF)
-        ElseIf RadioButton3.Checked Then
-            printObj.ExportDGV(d1, VBprinter.ExportDGV.ExportDGVType.RTF)
-        ElseIf RadioButton4.Checked Then
-            printObj.ExportDGV(d1, VBprinter.ExportDGV.ExportDGVType.HTML)
-        Else
-            ' RadioButton5 is checked by default, so this call without a type is the default path.
-            printObj.ExportDGV(d1)
-        End If
-        printObj.Dispose()
+        Try
+            If RadioButton1.Checked Then
+                printObj.ExportDGV(d1, VBprinter.ExportDGV.ExportDGVType.Excel)
+            ElseIf RadioButton2.Checked Then
+                printObj.ExportDGV(d1, VBprinter.ExportDGV.ExportDGVType.PDF)
+            ElseIf RadioButton3.Checked Then
+                printObj.ExportDGV(d1, VBprinter.ExportDGV.ExportDGVType.RTF)
+            ElseIf RadioButton4.Checked Then
+                printObj.ExportDGV(d1, VBprinter.ExportDGV.ExportDGVType.HTML)
+            Else
+                ' RadioButton5 is checked by default, so this call without a type is the default path.
+                printObj.ExportDGV(d1)
+            End If
+        Finally
+            printObj.Dispose()
+        End Try
         printObj = Nothing
     End Sub
 

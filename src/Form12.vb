@@ -68,6 +68,9 @@ Public Class Form12
         Next
 
         p.NewRow(20)
+        ' The closing line has no row check of its own, so the automatic one moves it to a new
+        ' page when the last page is full.
+        p.IsNeedCheckNewPage = True
         p.DrawText("联系邮箱：user@mail.example  QQ：10000001(这里的内容只有表格最后一页的尾部打印一次哦)", p.PaperPrintWidth, New Font("宋体", 13), 0)
 
         p.EndDoc()
@@ -101,6 +104,7 @@ Public Class Form12
         p.DrawCell(t, colwidth(17), h, fnt, , "1101")
         ' Only the last column uses "1111"; the rest use "1101".
         p.DrawCell(t, colwidth(18), h, fnt, , "1111")
+        fnt.Dispose()
     End Sub
     Private Sub DrawTitle()
         Dim fnt As Font
@@ -108,11 +112,13 @@ Public Class Form12
         Dim head As String = "自定义方式打印，复杂表头，每页都可以打印页眉与页脚，很灵活哦，换页效果也很好哦"
         p.DrawText(head, p.PaperPrintWidth, p.MeasureText(head, fnt).Height, fnt, Color.Blue)
         p.NewRow(p.LastDrawTextHeight * 1.8)
+        fnt.Dispose()
 
         fnt = New Font("宋体", 12, FontStyle.Bold)
         head = "这里可以打印表头等内容,内容多于一行也会自动换行的"
         p.DrawText(head, p.PaperPrintWidth, p.MeasureText(head, fnt).Height, fnt, , StringAlignment.Near)
         p.NewRow(p.LastDrawTextHeight * 1.5)
+        fnt.Dispose()
     End Sub
     Private Sub DrawHeader()
         Dim fnt As Font
@@ -222,6 +228,7 @@ Public Class Form12
         ' Currenty is back at the second tier, so advancing th2 + th3 lands just below the whole
         ' header.
         p.NewRow(th2 + th3)
+        fnt.Dispose()
     End Sub
 
     Private Sub p_HeaderFooterOut(ByVal pages As Integer, ByVal curpage As Integer) Handles p.HeaderFooterOut

@@ -54,6 +54,7 @@ Public Class Form13
 
         ' The last row skips the break test, so the footer of the final page is drawn here.
         PrintFooter(MemStr, p, MemHeight)
+        p.Dispose()
     End Sub 'myp_PrintDocument
 
     Private Sub PrintHeader()
@@ -64,12 +65,14 @@ Public Class Form13
             Dim tempsize As System.Drawing.SizeF = myp.MeasureText(Me.maintitle.Text, p, myp.PaperPrintWidth)
             myp.DrawText(Me.maintitle.Text, myp.PaperPrintWidth, tempsize.Height, p, System.Drawing.Color.Blue, StringAlignment.Center, StringAlignment.Center, True, False, False, False, 0, 0)
             myp.NewRow(myp.LastDrawTextHeight * 1.6)
+            p.Dispose()
         End If
         If Trim(subtitle.Text) <> "" Then
             Dim p As New Font("华文行楷", 13)
             Dim tempsize As SizeF = myp.MeasureText(Me.subtitle.Text, p, myp.PaperPrintWidth)
             myp.DrawText(Me.subtitle.Text, myp.PaperPrintWidth, tempsize.Height, p, Color.Blue, StringAlignment.Center, StringAlignment.Center, True, False, False, False, 0, 0)
             myp.NewRow(myp.LastDrawTextHeight * 1.3)
+            p.Dispose()
         End If
         '//////////////////////////////////
         '以上是标题。下面是表头，一般在表头，单位，日期，填表人，查表人等指标。然后另起一行开始绘制表格。
@@ -78,6 +81,7 @@ Public Class Form13
             Dim tempsize As SizeF = myp.MeasureText(Me.dgvheader.Text, p, myp.PaperPrintWidth)
             myp.DrawText(Me.dgvheader.Text, myp.PaperPrintWidth, tempsize.Height, p, Color.Blue, StringAlignment.Near, StringAlignment.Center, True, False, False, False, 0, 0)
             myp.NewRow(myp.LastDrawTextHeight * 1.2)
+            p.Dispose()
         End If
         '///////////////////////////////////////////////////////////////////////////////////////
         myp.DrawDGVHeader(dgv1, CheckBox1.Checked, True, "1111", 6)

@@ -10,8 +10,7 @@ Public Class Form15
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         DgVprint1.PrintType = VBprinter.DGVprint.mytype.Common
         DgVprint1.Alignment = StringAlignment.Center
-        ' DgVprint1 is shared, so these margins stay in effect for later Button2 prints instead of
-        ' the designer's 254,254,254,100.
+        ' DgVprint1 is shared, so Button2 sets the designer's 254,254,254,100 back for its print.
         DgVprint1.PaperMargins = New Printing.Margins(150, 140, 150, 150)
         DgVprint1.SubTitle = "表格小标题"
         DgVprint1.MainTitle = "表格页脚每页重复打印测试(仅需将控件的IsDrawTableFooterEveryPage属性设置为True即可)"
@@ -27,6 +26,7 @@ Public Class Form15
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         DgVprint1.PrintType = VBprinter.DGVprint.mytype.Common
         DgVprint1.Alignment = StringAlignment.Center
+        DgVprint1.PaperMargins = New Printing.Margins(254, 254, 254, 100)
         DgVprint1.SubTitle = "表格小标题"
         DgVprint1.MainTitle = "表格页脚每页重复打印测试(仅需将控件的IsDrawTableFooterEveryPage属性设置为True即可)"
         DgVprint1.TableFooterLeft = "表格页脚内容（左边）"

@@ -126,19 +126,19 @@ Public Class Form2
         ElseIf printtype = 8 Then
             Me.D2.AutoResizeColumns(DataGridViewAutoSizeColumnsMode.AllCells)
             Me.D2.AutoResizeRows(DataGridViewAutoSizeRowsMode.AllCells)
-            myp.PrintDGVPages(Me.D1, 1, "完全按DataGridView2的内容输出,横向多页输出,左边第一列做为固定列每页都重复,并且每页会自动缩放适合页宽", New Font("黑体", 16), StringAlignment.Center, "1111", True, 5, False, True, 0, 0, True, Nothing)
+            myp.PrintDGVPages(Me.D2, 1, "完全按DataGridView2的内容输出,横向多页输出,左边第一列做为固定列每页都重复,并且每页会自动缩放适合页宽", New Font("黑体", 16), StringAlignment.Center, "1111", True, 5, False, True, 0, 0, True, Nothing)
         ElseIf printtype = 9 Then
             Me.D2.AutoResizeColumns(DataGridViewAutoSizeColumnsMode.AllCells)
             Me.D2.AutoResizeRows(DataGridViewAutoSizeRowsMode.AllCells)
-            myp.PrintDGVPages(Me.D1, 0, "完全按DataGridView2的内容输出,横向多页输出,没有固定列,并且每页不会自动缩放适合页宽,且每页都打印标题列", New Font("黑体", 16), "子标题", New Font("宋体", 12), StringAlignment.Center, "1111", False, New Font("宋体", 10), "上左", "上中", "上右", Me.Font, "下左", "下中", "下右", 5, True, False, 0, 0, True, Nothing, StringAlignment.Near, StringAlignment.Center, StringAlignment.Far, StringAlignment.Near, StringAlignment.Center, StringAlignment.Far)
+            myp.PrintDGVPages(Me.D2, 0, "完全按DataGridView2的内容输出,横向多页输出,没有固定列,并且每页不会自动缩放适合页宽,且每页都打印标题列", New Font("黑体", 16), "子标题", New Font("宋体", 12), StringAlignment.Center, "1111", False, New Font("宋体", 10), "上左", "上中", "上右", Me.Font, "下左", "下中", "下右", 5, True, False, 0, 0, True, Nothing, StringAlignment.Near, StringAlignment.Center, StringAlignment.Far, StringAlignment.Near, StringAlignment.Center, StringAlignment.Far)
         ElseIf printtype = 10 Then
             Me.D1.AutoResizeColumns(DataGridViewAutoSizeColumnsMode.AllCells)
             Me.D1.AutoResizeRows(DataGridViewAutoSizeRowsMode.AllCells)
-            myp.PrintDGVgzt(Me.D2, "以工资条形式打印DataGridView1表格的内容(不打印单元格背景颜色)", New Font("黑体", 15), "小标题", New Font("华文行楷", 13), StringAlignment.Near, "1111", False, False, 0, False, 50, False, False, 0, 0, True, Nothing)
+            myp.PrintDGVgzt(Me.D1, "以工资条形式打印DataGridView1表格的内容(不打印单元格背景颜色)", New Font("黑体", 15), "小标题", New Font("华文行楷", 13), StringAlignment.Near, "1111", False, False, 0, False, 50, False, False, 0, 0, True, Nothing)
         ElseIf printtype = 11 Then
             Me.D1.AutoResizeColumns(DataGridViewAutoSizeColumnsMode.AllCells)
             Me.D1.AutoResizeRows(DataGridViewAutoSizeRowsMode.AllCells)
-            myp.PrintDGVgzt(Me.D2, "以工资条形式打印DataGridView1表格的内容(要打印单元格背景颜色)", New Font("黑体", 15), "小标题", New Font("华文行楷", 13), StringAlignment.Near, "1111", False, False, 0, False, 50, False, True, 0, 0, True, Nothing)
+            myp.PrintDGVgzt(Me.D1, "以工资条形式打印DataGridView1表格的内容(要打印单元格背景颜色)", New Font("黑体", 15), "小标题", New Font("华文行楷", 13), StringAlignment.Near, "1111", False, False, 0, False, 50, False, True, 0, 0, True, Nothing)
         ElseIf printtype = 12 Then
             Me.D2.AutoResizeColumns(DataGridViewAutoSizeColumnsMode.AllCells)
             Me.D2.AutoResizeRows(DataGridViewAutoSizeRowsMode.AllCells)

@@ -34,9 +34,9 @@ Public Class Form5
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        ' TextBox1 must hold an integer that is a valid column index in both d1 and d2; empty or
-        ' non-numeric text makes CInt throw.
-        d2.Columns(CInt(TextBox1.Text)).Visible = Not d1.Columns(CInt(TextBox1.Text)).Visible
+        ' TextBox1 must hold an integer that is a valid column index in d2; empty or non-numeric
+        ' text makes CInt throw.
+        d2.Columns(CInt(TextBox1.Text)).Visible = Not d2.Columns(CInt(TextBox1.Text)).Visible
     End Sub
 
     Private Sub VB2008Print1_HeaderFooterOut(ByVal pages As Integer, ByVal curpage As Integer) Handles VB2008Print1.HeaderFooterOut

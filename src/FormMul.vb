@@ -47,6 +47,8 @@ Public Class FormMul
         myp.DrawTitle("以下是下面显示的那个MulHeaderDataGridView单元格内容合并打印的结果", ft, Color.Blue, 0)
         ' The header tree is passed so the printout keeps the multi-level column header.
         myp.PrintDGV(d1, "单元格内容合并打印测试", ft, StringAlignment.Center, "1111", True, True, 0, True, True, 0, 0, True, d1.ColHeaderTreeView)
+        f.Dispose()
+        ft.Dispose()
     End Sub
 
     Private Sub d1_Sorted(ByVal sender As Object, ByVal e As System.EventArgs) Handles d1.Sorted

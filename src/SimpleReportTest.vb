@@ -70,10 +70,10 @@ Public Class SimpleReportTest
         D2.Columns.Add(drgObjv)
         drgObjv.ThreeState = False
         ' Column 4 is the check box column and exists only after its Add.
-        D2.Rows(0).Cells(4).Value = "True"
-        D2.Rows(11).Cells(4).Value = "False"
-        D2.Rows(7).Cells(4).Value = "True"
-        D2.Rows(8).Cells(4).Value = "True"
+        D2.Rows(0).Cells(4).Value = "YES"
+        D2.Rows(11).Cells(4).Value = "NO"
+        D2.Rows(7).Cells(4).Value = "YES"
+        D2.Rows(8).Cells(4).Value = "YES"
 
     End Sub
 

@@ -64,10 +64,9 @@ Public Class printpapersize
         DgVprint1.IsShowMessageIfPrinterNotSupportPaper = False
         DgVprint1.PaperKind = PaperKind.Custom
         DgVprint1.PaperName = "我的自定义纸张"
-        ' Implicit conversion of the text to this Decimal property throws on non-numeric input,
-        ' unlike Val in the other two methods.
-        DgVprint1.PaperWidth = TextBox1.Text
-        DgVprint1.PaperHeight = TextBox2.Text
+        ' Val, as in the other two methods, yields 0 for empty or non-numeric text.
+        DgVprint1.PaperWidth = Val(TextBox1.Text)
+        DgVprint1.PaperHeight = Val(TextBox2.Text)
 
         DgVprint1.Print(D1, True)
 

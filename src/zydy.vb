@@ -108,7 +108,8 @@ Public Class zydy
         myp.NewRow(rowheight)
 
         rowheight = 900
-        ' The wider cell margin applies to every cell after this line; nothing below sets it back.
+        ' The wider cell margin applies to the two cells below; it is set back to the designer's 0
+        ' after them, so the next render lays out the earlier cells the same way.
         myp.CellMargin = New System.Drawing.Printing.Margins(30, 30, 30, 30)
         myp.DrawCell("个  人  简  介", 170, rowheight, f14, Color.Black, "1111", StringAlignment.Center, StringAlignment.Center, False, False, False, True)
         Dim jj As String = "热爱计算机，特别是程序设计，先后自学C#、PowerBuilder、Delphi、VB.NET、ASP等多种编程语言，名符其实的程序迷。"
@@ -132,6 +133,7 @@ Public Class zydy
         jj += "2006年取得网络工程师证书"
 
         myp.DrawCell(jj, 1380, rowheight, f14, Color.Black, "1111", StringAlignment.Near, StringAlignment.Near, True)
+        myp.CellMargin = New System.Drawing.Printing.Margins(0, 0, 0, 0)
 
         myp.NewRow(myp.LastDrawTextHeight)
 

@@ -213,7 +213,7 @@ Public Class DGVprintTests
     End Sub
 
     <Fact>
-    Public Sub Form15FooterOnEveryPageWithTheMarginsOfButton1KeptForButton2()
+    Public Sub Form15FooterOnEveryPageWithTheDesignersMarginsForButton2()
         Test(Of test.Form15)(
             Sub(form)
                 Click(AddressOf form.Button2.PerformClick)
@@ -225,7 +225,7 @@ Public Class DGVprintTests
                 Assert.All(Enumerable.Range(0, doc.Pages.Count), Sub(p) Assert.Contains("表格页脚内容（右边）", Texts(p)))
                 Click(AddressOf form.Button2.PerformClick)
                 Dim page = doc.Pages(0)
-                Assert.Equal({150, 140, 150, 150}, {page.MarginLeft, page.MarginRight, page.MarginTop, page.MarginBottom}.Select(Function(m) CInt(Math.Round(m * 2.54))))
+                Assert.Equal({254, 254, 254, 100}, {page.MarginLeft, page.MarginRight, page.MarginTop, page.MarginBottom}.Select(Function(m) CInt(Math.Round(m * 2.54))))
             End Sub)
     End Sub
 
@@ -273,6 +273,9 @@ Public Class DGVprintTests
                 Click(AddressOf form.Button2.PerformClick)
                 Assert.Equal({512, 591}, {CInt(doc.Pages(0).Width), CInt(doc.Pages(0).Height)})
                 Assert.True(doc.Pages.All(Function(p) p.PaperName = "我的自定义纸张" AndAlso p.Landscape))
+                form.TextBox1.Text = ""
+                Click(AddressOf form.Button2.PerformClick) ' read as 0, as the other two print buttons read it
+                Assert.Equal({"打印设置", "DataGridView打印预览窗口"}, captions)
             End Sub)
     End Sub
 
@@ -288,6 +291,7 @@ Public Class DGVprintTests
                 Click(AddressOf form.Button2.PerformClick)
                 Assert.Equal({"SimpleReport打印预览（第二个打印方案）"}, captions)
                 Assert.Equal({"表格2（258行）", "SimpleReport"}, {Texts(0)(0), doc.WaterMarkText})
+                Assert.Equal(3, doc.Pages.SelectMany(Function(p) p.Items).Count(Function(i) i.Kind = ItemKind.CheckBox AndAlso i.Checked))
                 Assert.Contains("第257行 第1列", Texts(doc.Pages.Count - 1)) ' the 258th row is the grid's new-row line
                 Assert.Equal(200 / 2.54F, doc.Pages(0).MarginTop, 2)
             End Sub)

@@ -396,6 +396,8 @@ Public Class EngineTests
                    Assert.Equal({"83 x 117"}, ReadPdf(name & ".pdf").Item1)
                    ' Page setup lays the embedded preview out again on the chosen paper and margins.
                    Dim left = zydy.Pages(0).MarginLeft
+                   Dim nameCell = Function() zydy.Pages(0).Items.First(Function(i) i.Text = "姓名").Bounds.Size
+                   Dim nameSize = nameCell()
                    Answering(Sub() Press(zydy, "页面设置"), Function(f)
                                                                 CType(All(f).First(Function(c) c.Name = "radio_landscape"), RadioButton).Checked = True
                                                                 Dim box = All(f).First(Function(c) c.Name = "textbox_left")
@@ -404,6 +406,7 @@ Public Class EngineTests
                                                             End Function)
                    Assert.True(zydy.Pages(0).Width > zydy.Pages(0).Height)
                    Assert.InRange(zydy.Pages(0).MarginLeft, 1.9 * left, 2.1 * left)
+                   Assert.Equal(nameSize, nameCell()) ' the cells before the résumé's wide-margin ones keep theirs
                    Dim pdf = Printed(Sub() Answering(Sub() Press(zydy, "打印"), AddressOf PressOK), "这是简历的结束行")
                    Assert.Equal(Enumerable.Repeat("117 x 83", zydy.Pages.Count), pdf.Item1)
                    For Each file In Directory.GetFiles(Path.GetTempPath(), Path.GetFileName(name) & "*")

@@ -81,20 +81,16 @@ Public Class TableTests
                    Dim down = bands(Pages(f, Sub() f.ToolStripMenuItem1.PerformClick()).Last())
                    Assert.False(down.ContainsKey(False))
                    Assert.All(Pages(f, Sub() f.DataGridView控件内容输出方式四ToolStripMenuItem.PerformClick()), Sub(p) Assert.Contains("下左", Texts(p)))
-                   ' Across pages: the first column comes again on the second page with the columns that did not fit.
-                   Dim wide = Pages(f, Sub() f.DataGridView控件内容输出方式五ToolStripMenuItem.PerformClick())
-                   Assert.Equal({"BJHX", "华北"}, {"BJHX", "华北"}.Where(Function(t) Texts(wide(1)).Contains(t)).ToArray())
-                   Assert.DoesNotContain("华星贸易", Texts(wide(1)))
-                   Assert.DoesNotContain("BJHX", Texts(Pages(f, Sub() f.DataGridView控件内容输出方式五横向多页输出二ToolStripMenuItem.PerformClick())(1)))
-                   ' Payslips: a header above every row, 50 units apart, no zero values.
-                   f.D2.Rows(1).Cells(1).Value = 0
+                   ' Across pages and payslips print the grid they resize and name in their titles.
+                   For Each item In {f.DataGridView控件内容输出方式五ToolStripMenuItem, f.DataGridView控件内容输出方式五横向多页输出二ToolStripMenuItem}
+                       Assert.Contains("第" & Rows(f.D2) & "行 第3列", Texts(Pages(f, AddressOf item.PerformClick)))
+                   Next
+                   ' Payslips: a header above every row, 50 units apart.
                    Dim slips = Pages(f, Sub() f.DataGridVew控件内容工资条形式打印ToolStripMenuItem.PerformClick())
-                   Assert.Equal(Rows(f.D2), Texts(slips).Count(Function(t) t = "按钮列"))
-                   Assert.DoesNotContain("0", Texts(slips))
-                   Dim cell = slips(1).Items.First(Function(i) i.Kind = ItemKind.Text AndAlso i.Text.EndsWith(" 第1列")).Bounds
-                   Dim nextHead = Items(slips(1), "第1列").Select(Function(i) i.Bounds.Y).First(Function(y) y > cell.Y)
-                   Assert.InRange(nextHead - cell.Bottom, 50 * 100 / 254.0F, 50 * 100 / 254.0F + 4)
-                   Assert.Empty(slips(1).Items.Where(Function(i) i.Kind = ItemKind.Fill))
+                   Assert.Equal(Rows(f.D1), Texts(slips).Count(Function(t) t = "客户ID"))
+                   Dim cell = Items(slips(0), "BJHX")(0).Bounds
+                   Assert.InRange(Items(slips(0), "客户ID")(1).Bounds.Y - cell.Bottom, 50 * 100 / 254.0F, 50 * 100 / 254.0F + 4)
+                   Assert.Empty(slips(0).Items.Where(Function(i) i.Kind = ItemKind.Fill))
                    f.Close()
                End Sub)
     End Sub
