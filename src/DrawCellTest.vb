@@ -16,7 +16,7 @@ Public Class DrawCellTest
     ''' Cells are laid out left to right, and each NewRow moves down by an explicit height, so the
     ''' order of calls is the page layout.
     ''' </summary>
-    Private Sub VB2008Print1_PrintDocument() Handles myp.PrintDocument
+    Private Sub myp_PrintDocument() Handles myp.PrintDocument
         myp.NewPage(True)
         ' Set here as well as in the designer so the sizes below are read in the same unit on
         ' every run of this handler.

@@ -8,7 +8,7 @@ Public Class Form11
     Public isimmediateprint As Boolean = False
     Public IsImmediatePrintNotPreviewShowPrintDialog As Boolean = False
     Public rowstoprint As Integer
-    Private Sub VB2008Print1_PrintDocument() Handles p.PrintDocument
+    Private Sub p_PrintDocument() Handles p.PrintDocument
     End Sub
     Private Sub Form11_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         If isimmediateprint = True Then

@@ -1,7 +1,7 @@
 Imports VBprinter
 Public Class Form12
 
-    Private Sub VB2008Print1_PrintDocument() Handles p.PrintDocument
+    Private Sub p_PrintDocument() Handles p.PrintDocument
 
     End Sub
     ''' <summary>
@@ -9,7 +9,7 @@ Public Class Form12
     ''' one changes the groups too.
     ''' </summary>
     Dim colwidth(18) As Single
-    Private Sub Form11_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Form12_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         p.PageUnits = VB2008Print.PageExportUnit.Pixel
         colwidth(0) = 100
         colwidth(1) = 220

@@ -2,7 +2,7 @@ Imports System.Data.SqlClient
 Public Class Form17
 
     Dim printtype As Integer
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Form17_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Fill must run first, since the row and column counts below are read from the filled
         ' table.
         Me.客户TableAdapter.Fill(Me.NorthwindDataSet.客户)

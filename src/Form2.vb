@@ -16,7 +16,7 @@ Public Class Form2
     ''' Each render opens a page, draws the branch for printtype, then draws the shared trailing
     ''' block.
     ''' </summary>
-    Private Sub UserControl11_Printdocument() Handles myp.PrintDocument
+    Private Sub myp_PrintDocument() Handles myp.PrintDocument
         ' Margins takes left, right, top, bottom: 100, 200, 200, 300. They apply only to the
         ' NewPage calls that pass them.
         Dim mymargin As New Printing.Margins(100, 200, 200, 300)
@@ -310,7 +310,7 @@ Public Class Form2
     ''' Receives pages as the total page count and curpage as the current page, both used in the
     ''' footer and the right-edge page text.
     ''' </summary>
-    Private Sub UserControl11_HeaderOut(ByVal pages As Integer, ByVal curpage As Integer) Handles myp.HeaderFooterOut
+    Private Sub myp_HeaderFooterOut(ByVal pages As Integer, ByVal curpage As Integer) Handles myp.HeaderFooterOut
 
         myp.PrintHeader(Me.PictureBox3.Image, Nothing, Me.PictureBox1.Image)
         myp.PrintHeader("联系邮箱：printdemo@mail.example", "", "示例单位", New Font("隶书", 10), Color.Blue, 0)
@@ -322,10 +322,9 @@ Public Class Form2
     End Sub
 
     ''' <summary>
-    ''' Despite its name, this handles Form2's Load. It fills D1 from the 客户 table and builds D2 by
-    ''' hand.
+    ''' Fills D1 from the 客户 table and builds D2 by hand.
     ''' </summary>
-    Private Sub Form1_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+    Private Sub Form2_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
 
         Me.TreeView1.ExpandAll()
         ' Nodes(0) needs at least one root node; the designer adds twenty.
@@ -437,7 +436,7 @@ Public Class Form2
         myp.InvalidatePreview()
     End Sub
 
-    Private Sub DataGridView控件内容输出方式四多栏输出二ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem1.Click
+    Private Sub ToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem1.Click
         printtype = 7
         myp.InvalidatePreview()
     End Sub
@@ -462,7 +461,7 @@ Public Class Form2
         myp.InvalidatePreview()
     End Sub
 
-    Private Sub DataGridView控件内容输出方式四多栏输出二ToolStripMenuItem_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DataGridView控件内容输出方式四多栏输出二ToolStripMenuItem.Click
+    Private Sub DataGridView控件内容输出方式四多栏输出二ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DataGridView控件内容输出方式四多栏输出二ToolStripMenuItem.Click
 
         '方式12
         printtype = 12
@@ -513,7 +512,7 @@ Public Class Form2
 
     End Sub
 
-    Private Sub myp_EndPrintToPrinter_1() Handles myp.EndPrintToPrinter
+    Private Sub myp_EndPrintToPrinter() Handles myp.EndPrintToPrinter
 
     End Sub
 
@@ -546,7 +545,7 @@ Public Class Form2
         myp.InvalidatePreview()
     End Sub
 
-    Private Sub 纯文本输出测试ToolStripMenuItem_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 纯文本输出测试ToolStripMenuItem.Click
+    Private Sub 纯文本输出测试ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 纯文本输出测试ToolStripMenuItem.Click
 
         printtype = 1
         myp.InvalidatePreview()

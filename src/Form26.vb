@@ -1,7 +1,7 @@
 Public Class Form26
     Dim printtype As Integer
     
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Form26_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Me.客户TableAdapter.Fill(Me.NorthwindDataSet.客户)
         Me.d1.DataSource = Me.NorthwindDataSet.客户

@@ -1,6 +1,6 @@
 Public Class Form3
     Dim printtype As Integer
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Form3_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Both tables are filled before the grids are bound, so each grid has its rows on first
         ' display.
         Me.产品TableAdapter.Fill(Me.NorthwindDataSet.产品)

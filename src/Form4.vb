@@ -6,7 +6,7 @@ Public Class Form4
     ''' All four tables are filled before any button can print them; each adapter clears its table
     ''' first, so a reload replaces rows rather than appending.
     ''' </summary>
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Form4_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         '注意：此代码将数据加载到表“NorthwindDataSet.供应商”中。您可以根据需要移动或删除它。
         Me.供应商TableAdapter.Fill(Me.NorthwindDataSet.供应商)
         '注意：此代码将数据加载到表“NorthwindDataSet.订单”中。您可以根据需要移动或删除它。

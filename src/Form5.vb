@@ -25,11 +25,11 @@ Public Class Form5
         d1.AutoResizeColumns(DataGridViewAutoSizeColumnsMode.AllCells)
     End Sub
 
-    Private Sub MulHeaderDataGridView_ClientSizeChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles d1.ClientSizeChanged
+    Private Sub d1_ClientSizeChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles d1.ClientSizeChanged
 
     End Sub
 
-    Private Sub MulHeaderDataGridView_ColumnDisplayIndexChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewColumnEventArgs) Handles d1.ColumnDisplayIndexChanged
+    Private Sub d1_ColumnDisplayIndexChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewColumnEventArgs) Handles d1.ColumnDisplayIndexChanged
 
     End Sub
 

@@ -26,12 +26,12 @@ Public Class FormMul
         d1.RefreshMergeSetting()
         myp.InvalidatePreview()
     End Sub
-    Private Sub VB2008Print1_HeaderFooterOut(ByVal pages As Integer, ByVal curpage As Integer) Handles myp.HeaderFooterOut
+    Private Sub myp_HeaderFooterOut(ByVal pages As Integer, ByVal curpage As Integer) Handles myp.HeaderFooterOut
         myp.PrintFooter("示例单位", "第 " & curpage & " 页 共 " & pages & " 页", "", 0)
         myp.PrintHeader("中国", "某省 某市", "", New Font("华文行楷", 10.0F, FontStyle.Bold), Color.Red, 0)
     End Sub
 
-    Private Sub VB2008Print1_PrintDocument() Handles myp.PrintDocument
+    Private Sub myp_PrintDocument() Handles myp.PrintDocument
         myp.NewPage()
 
         Dim t As String = "从5.3版起，MulHeaderDataGridView组件具有单元格内容合并显示功能（方法是通过设置单元格内容的合并标识），打印控件也可以以单元格内容合并方式打印，但目前，MulHeaderDataGridView组件"

@@ -13,7 +13,7 @@ Public Class zydy
         Me.MyPrint()
     End Sub
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub zydy_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         myp.InvalidatePreview()
 
