@@ -6,18 +6,17 @@ Public Class ExportTest
         ' binding source.
         Me.供应商TableAdapter.Fill(Me.NorthwindDataSet.供应商)
         Dim colCount As Integer = 2
-        Dim i As Integer = 105
+        Dim rowCount As Integer = 105
         Me.D2.ColumnCount = colCount
-        Me.D2.RowCount = i
+        Me.D2.RowCount = rowCount
         For m As Integer = 0 To colCount - 1
-            Dim col As DataGridViewColumn = Me.D2.Columns(m)
-            col.HeaderText = "第" & CStr(m + 1) & "列"
+            Me.D2.Columns(m).HeaderText = "第" & (m + 1) & "列"
         Next
-        Dim col1 As New DataGridViewButtonColumn
-        col1.HeaderText = "按钮列"
-        col1.Visible = True
-        col1.DefaultCellStyle.BackColor = Color.DarkGray
-        D2.Columns.Add(col1)
+        Dim buttonCol As New DataGridViewButtonColumn
+        buttonCol.HeaderText = "按钮列"
+        buttonCol.Visible = True
+        buttonCol.DefaultCellStyle.BackColor = Color.DarkGray
+        D2.Columns.Add(buttonCol)
 
         ' Cells(2) is the button column added just above, so this styling must stay after that
         ' Add.
@@ -27,31 +26,30 @@ Public Class ExportTest
         colCount = 3
         ' colCount now 3, so the button column (index 2) also gets text; this must run after it is
         ' added.
-        For m As Integer = 0 To i - 1
+        For m As Integer = 0 To rowCount - 1
             Dim r As DataGridViewRow = Me.D2.Rows(m)
             For n As Integer = 0 To colCount - 1
-                Dim c As DataGridViewCell = r.Cells(n)
-                c.Value = "第" & CStr(m + 1) & "行 第" & CStr(n + 1) & "列"
+                r.Cells(n).Value = "第" & (m + 1) & "行 第" & (n + 1) & "列"
             Next
         Next
         D2.Columns(2).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
         D2.Columns(1).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
         D2.Rows(0).Cells(0).Value = "表格2"
-        Dim col4 As New DataGridViewCheckBoxColumn
-        Dim col3 As New DataGridViewImageColumn
-        col3.HeaderText = "图片框"
-        col3.Visible = True
-        col3.ImageLayout = DataGridViewImageCellLayout.Zoom
-        D2.Columns.Add(col3)
+        Dim checkBoxCol As New DataGridViewCheckBoxColumn
+        Dim imageCol As New DataGridViewImageColumn
+        imageCol.HeaderText = "图片框"
+        imageCol.Visible = True
+        imageCol.ImageLayout = DataGridViewImageCellLayout.Zoom
+        D2.Columns.Add(imageCol)
         ' Cells(3) is the image column added just above; the picture and icon are zoomed to fit
         ' the cell.
         D2.Rows(0).Cells(3).Value = My.Resources.mybmp
         D2.Rows(3).Cells(3).Value = My.Resources.myico
-        col4.HeaderText = "复选框"
-        col4.Visible = True
-        col4.TrueValue = "YES"
-        col4.FalseValue = "NO"
-        D2.Columns.Add(col4)
+        checkBoxCol.HeaderText = "复选框"
+        checkBoxCol.Visible = True
+        checkBoxCol.TrueValue = "YES"
+        checkBoxCol.FalseValue = "NO"
+        D2.Columns.Add(checkBoxCol)
 
         ' Values must match TrueValue and FalseValue, or the check box cannot map them to a
         ' checked state.

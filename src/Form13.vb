@@ -18,15 +18,15 @@ Public Class Form13
     Private Sub myp_PrintDocument() Handles myp.PrintDocument
         myp.NewPage()
         '////////////////////////////////////////////////////////
-        Dim p As New System.Drawing.Font("宋体", 10) '打印时的字体。
+        Dim fnt As New System.Drawing.Font("宋体", 10) '打印时的字体。
         Dim MemHeight As Single '计算用的表尾的高度
         Dim MemStr As String '计算用的表尾文字。
         ' The header is drawn just before the first row of each page, so an empty grid prints no
         ' header, only the footer.
         Dim IsPrintHeader As Boolean = True  '标记是否需要打印表格头
         MemStr = Microsoft.VisualBasic.Trim(dgvfooter.Text)
-        MemHeight = myp.MeasureText(MemStr, p, myp.PaperPrintWidth).Height
-        Dim LastRowHeight As Single '下一行的高度
+        MemHeight = myp.MeasureText(MemStr, fnt, myp.PaperPrintWidth).Height
+        Dim NextRowHeight As Single '下一行的高度
         Dim i As Integer
         For i = 0 To dgv1.RowCount - 1
             If IsPrintHeader Then
@@ -37,15 +37,15 @@ Public Class Form13
             '打印一行完毕。在此处测量加上下一行和表尾是否超出本页，如果超出了，就先打印表尾，然后换页重新开始。
 
             If i <> dgv1.RowCount - 1 Then
-                LastRowHeight = dgv1.Rows.Item(i + 1).Height
+                NextRowHeight = dgv1.Rows.Item(i + 1).Height
                 ' Row heights are in screen pixels, so convert them to print units before testing
                 ' against the page.
-                LastRowHeight = myp.ConvFromDisplay(CSng(LastRowHeight), False)
+                NextRowHeight = myp.ConvFromDisplay(NextRowHeight, False)
                 ' Break before the footer stops fitting: the test reserves the footer height plus
                 ' the next row's height, so the footer always lands on the same page as the row
                 ' above it.
-                If myp.IsNewPage(MemHeight + LastRowHeight, False, False) Then
-                    PrintFooter(MemStr, p, MemHeight)
+                If myp.IsNewPage(MemHeight + NextRowHeight, False, False) Then
+                    PrintFooter(MemStr, fnt, MemHeight)
                     myp.NewPage()
                     IsPrintHeader = True
                 End If
@@ -53,35 +53,35 @@ Public Class Form13
         Next
 
         ' The last row skips the break test, so the footer of the final page is drawn here.
-        PrintFooter(MemStr, p, MemHeight)
-        p.Dispose()
+        PrintFooter(MemStr, fnt, MemHeight)
+        fnt.Dispose()
     End Sub 'myp_PrintDocument
 
     Private Sub PrintHeader()
         ' Start each page's titles at the left edge of the printable area.
         myp.Currentx = 0
         If Microsoft.VisualBasic.Trim(Me.maintitle.Text) <> "" Then
-            Dim p As New System.Drawing.Font("黑体", 18, System.Drawing.FontStyle.Bold)
-            Dim tempsize As System.Drawing.SizeF = myp.MeasureText(Me.maintitle.Text, p, myp.PaperPrintWidth)
-            myp.DrawText(Me.maintitle.Text, myp.PaperPrintWidth, tempsize.Height, p, System.Drawing.Color.Blue, StringAlignment.Center, StringAlignment.Center, True, False, False, False, 0, 0)
+            Dim fnt As New System.Drawing.Font("黑体", 18, System.Drawing.FontStyle.Bold)
+            Dim tempsize As System.Drawing.SizeF = myp.MeasureText(Me.maintitle.Text, fnt, myp.PaperPrintWidth)
+            myp.DrawText(Me.maintitle.Text, myp.PaperPrintWidth, tempsize.Height, fnt, System.Drawing.Color.Blue, StringAlignment.Center, StringAlignment.Center, True, False, False, False, 0, 0)
             myp.NewRow(myp.LastDrawTextHeight * 1.6)
-            p.Dispose()
+            fnt.Dispose()
         End If
         If Trim(subtitle.Text) <> "" Then
-            Dim p As New Font("华文行楷", 13)
-            Dim tempsize As SizeF = myp.MeasureText(Me.subtitle.Text, p, myp.PaperPrintWidth)
-            myp.DrawText(Me.subtitle.Text, myp.PaperPrintWidth, tempsize.Height, p, Color.Blue, StringAlignment.Center, StringAlignment.Center, True, False, False, False, 0, 0)
+            Dim fnt As New Font("华文行楷", 13)
+            Dim tempsize As SizeF = myp.MeasureText(Me.subtitle.Text, fnt, myp.PaperPrintWidth)
+            myp.DrawText(Me.subtitle.Text, myp.PaperPrintWidth, tempsize.Height, fnt, Color.Blue, StringAlignment.Center, StringAlignment.Center, True, False, False, False, 0, 0)
             myp.NewRow(myp.LastDrawTextHeight * 1.3)
-            p.Dispose()
+            fnt.Dispose()
         End If
         '//////////////////////////////////
         '以上是标题。下面是表头，一般在表头，单位，日期，填表人，查表人等指标。然后另起一行开始绘制表格。
         If Trim(Me.dgvheader.Text) <> "" Then
-            Dim p As New Font("宋体", 11)
-            Dim tempsize As SizeF = myp.MeasureText(Me.dgvheader.Text, p, myp.PaperPrintWidth)
-            myp.DrawText(Me.dgvheader.Text, myp.PaperPrintWidth, tempsize.Height, p, Color.Blue, StringAlignment.Near, StringAlignment.Center, True, False, False, False, 0, 0)
+            Dim fnt As New Font("宋体", 11)
+            Dim tempsize As SizeF = myp.MeasureText(Me.dgvheader.Text, fnt, myp.PaperPrintWidth)
+            myp.DrawText(Me.dgvheader.Text, myp.PaperPrintWidth, tempsize.Height, fnt, Color.Blue, StringAlignment.Near, StringAlignment.Center, True, False, False, False, 0, 0)
             myp.NewRow(myp.LastDrawTextHeight * 1.2)
-            p.Dispose()
+            fnt.Dispose()
         End If
         '///////////////////////////////////////////////////////////////////////////////////////
         myp.DrawDGVHeader(dgv1, CheckBox1.Checked, True, "1111", 6)

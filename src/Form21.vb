@@ -48,7 +48,6 @@ Public Class Form21
         ' Each copy gets a 50 gap above its title, so the second copy begins at half height + 50.
         myp.Currenty += 50
         Dim thetextfont As New Font("宋体", 10)
-        Dim thetextfont2 As New Font("华文行楷", 10, System.Drawing.FontStyle.Bold)
 
         Dim checkbox1 As CheckBox
         Dim myleftsf As New StringFormat(StringFormat.GenericTypographic)
@@ -235,19 +234,19 @@ Public Class Form21
         theText = "总经理意见：" & vbCrLf & vbCrLf & vbCrLf & "　　　　　　　　　　　总经理签字：" & vbCrLf & "　　　　　　　　　　　年    月   日"
         myp.DrawCell(theText, theLeftCellWidth / 2, theRowHeight, thetextfont, "2012", Color.Black, StringAlignment.Near, StringAlignment.Center)
 
-        Dim theCellWidthten As Single = 50
-        myp.DrawCell("说明", theCellWidthten, theRowHeight, "0012", Color.Black, StringAlignment.Center, StringAlignment.Center, True, False, False, True, 0, 0)
+        Dim theNoteCellWidth As Single = 50
+        myp.DrawCell("说明", theNoteCellWidth, theRowHeight, "0012", Color.Black, StringAlignment.Center, StringAlignment.Center, True, False, False, True, 0, 0)
         theText = "1、返回公司时间为销假时间" & vbCrLf & "2、所有员工3天以上请假需要总经理批准" & vbCrLf & "3、本表存人力资源部备案"
         ' The notes cell is 805 - 50 = 755 wide, so the 说明 column and the notes together fill the
         ' right half.
-        myp.DrawCell(theText, theLeftCellWidth / 2 - theCellWidthten, theRowHeight, thetextfont, "0022", Color.Black, StringAlignment.Near, StringAlignment.Center)
+        myp.DrawCell(theText, theLeftCellWidth / 2 - theNoteCellWidth, theRowHeight, thetextfont, "0022", Color.Black, StringAlignment.Near, StringAlignment.Center)
 
 
         myp.NewRow(theRowHeight)
 
     End Sub
 
-    Private Sub myp_QueryDefaultPageSettings(ByRef mypapesize As System.Drawing.Printing.PaperSize, ByRef thePaperMargin As System.Drawing.Printing.Margins, ByRef isPaperLandscape As Boolean) Handles myp.QueryDefaultPageSettings
-        mypapesize = New System.Drawing.Printing.PaperSize("A4", 0, 0)
+    Private Sub myp_QueryDefaultPageSettings(ByRef mypapersize As System.Drawing.Printing.PaperSize, ByRef thePaperMargin As System.Drawing.Printing.Margins, ByRef isPaperLandscape As Boolean) Handles myp.QueryDefaultPageSettings
+        mypapersize = New System.Drawing.Printing.PaperSize("A4", 0, 0)
     End Sub
 End Class

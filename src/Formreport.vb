@@ -14,17 +14,17 @@ Public Class Formreport
         ' them.
         Me.产品TableAdapter.Fill(Me.NorthwindDataSet.产品)
 
-        Dim c, a, b, r As Integer
-        a = 2
-        r = 258
+        Dim c, colCount, r, rowCount As Integer
+        colCount = 2
+        rowCount = 258
         ' d2 is unbound and built by hand. Columns are addressed by index from here on, so the
         ' order of the Add calls below fixes each index: 0 and 1 are text, 2 is buttons, 3 is
         ' images and 4 is checkboxes.
-        d2.ColumnCount = a
-        d2.RowCount = r
+        d2.ColumnCount = colCount
+        d2.RowCount = rowCount
 
         Dim column As DataGridViewColumn
-        For c = 0 To a - 1
+        For c = 0 To colCount - 1
             column = d2.Columns(c)
             column.HeaderText = "第" + CStr(c + 1) + "列"
         Next
@@ -39,21 +39,22 @@ Public Class Formreport
         d2.Rows(2).Cells(2).Style.ForeColor = Color.Blue
         d2.Rows(2).Cells(2).Style.Font = New Font("华文行楷", 12, FontStyle.Bold Or FontStyle.Strikeout Or FontStyle.Underline)
 
-        ' With a = 3 the loops also cover the button column. Its header set above is replaced by
-        ' 第3列, and each button shows the text written into its cell.
-        a = 3
+        ' With colCount = 3 the loops also cover the button column. Its header set above is
+        ' replaced by 第3列, and each button shows the text written into its cell.
+        colCount = 3
         Dim row As DataGridViewRow
-        For c = 0 To a - 1
+        For c = 0 To colCount - 1
             column = d2.Columns(c)
             column.HeaderText = "第" + CStr(c + 1) + "列"
             column.Name = "第" + CStr(c + 1) + "列"
         Next
 
-        ' Every row gets text in columns 0 to 2. With r = 258 this fills 258 × 3 = 774 cells.
-        For b = 0 To r - 1
-            row = d2.Rows(b)
-            For c = 0 To a - 1
-                row.Cells(c).Value = "第" + CStr(b + 1) + "行 第" + CStr(c + 1) + "列"
+        ' Every row gets text in columns 0 to 2. With rowCount = 258 this fills 258 × 3 = 774
+        ' cells.
+        For r = 0 To rowCount - 1
+            row = d2.Rows(r)
+            For c = 0 To colCount - 1
+                row.Cells(c).Value = "第" + CStr(r + 1) + "行 第" + CStr(c + 1) + "列"
             Next
         Next
 

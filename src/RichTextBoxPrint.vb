@@ -3,13 +3,13 @@ Public Class RichTextBoxPrint
     ''' 1 previews the two boxes as formatted text; any other value (Button4 sets 0) previews them
     ''' as images.
     ''' </summary>
-    Dim printtye As Integer = 1
+    Dim printtype As Integer = 1
 
     '1:打印RichTextBox控件内容的实例
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         ' Set this before InvalidatePreview, because the PrintDocument handler reads it while the
         ' preview is rebuilt.
-        printtye = 1
+        printtype = 1
         myp.InvalidatePreview() '刷新预览（激活PrintDocument事件）
     End Sub
 
@@ -31,7 +31,7 @@ Public Class RichTextBoxPrint
 
         '将RichTextBox打印到文档上,文本框的内容就打印上去了.
         '这个指令也会自己换行!不用再调用NewRow()
-        If printtye = 1 Then
+        If printtype = 1 Then
             myp.DrawRichTextBox(r1)
             myp.DrawRichTextBox(R2)
             '注意是连续打印 表格不会分开
@@ -47,15 +47,15 @@ Public Class RichTextBoxPrint
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         ' Only inch and millimetre toggle; any other unit is left unchanged.
-        If myp.PageUnits = VBprinter.VB2008Print.PageExportUnit.inch Then
-            myp.PageUnits = VBprinter.VB2008Print.PageExportUnit.millimeter
-        ElseIf myp.PageUnits = VBprinter.VB2008Print.PageExportUnit.millimeter Then
-            myp.PageUnits = VBprinter.VB2008Print.PageExportUnit.inch
+        If myp.PageUnits = VBprinter.VB2008Print.PageExportUnit.Inch Then
+            myp.PageUnits = VBprinter.VB2008Print.PageExportUnit.Millimeter
+        ElseIf myp.PageUnits = VBprinter.VB2008Print.PageExportUnit.Millimeter Then
+            myp.PageUnits = VBprinter.VB2008Print.PageExportUnit.Inch
         End If
     End Sub
 
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
-        printtye = 0
+        printtype = 0
         myp.InvalidatePreview() '刷新预览（激活PrintDocument事件）
     End Sub
 

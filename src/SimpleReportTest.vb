@@ -5,14 +5,14 @@ Public Class SimpleReportTest
         Me.供应商TableAdapter.Fill(Me.NorthwindDataSet.供应商)
 
         Dim maxColumn As Integer = 2
-        Dim maxRawCount As Integer = 258
-        Dim drgvc As DataGridViewColumn
+        Dim maxRowCount As Integer = 258
+        Dim dgvColumn As DataGridViewColumn
         D2.ColumnCount = maxColumn '初始化表格的列数
-        D2.RowCount = maxRawCount '初始化表格的行数
+        D2.RowCount = maxRowCount '初始化表格的行数
         Dim i, j As Integer
         For i = 0 To maxColumn - 1
-            drgvc = D2.Columns(i)
-            drgvc.HeaderText = "第" & (i + 1) & "列"
+            dgvColumn = D2.Columns(i)
+            dgvColumn.HeaderText = "第" & (i + 1) & "列"
         Next
 
         '添加一个按钮
@@ -31,16 +31,16 @@ Public Class SimpleReportTest
         ' fill loop below also writes text into its cells.
         maxColumn = 3
         For i = 0 To maxColumn - 1
-            drgvc = D2.Columns(i)
-            drgvc.HeaderText = "第" & (i + 1) & "列"
+            dgvColumn = D2.Columns(i)
+            dgvColumn.HeaderText = "第" & (i + 1) & "列"
         Next
 
         '添加数据
-        Dim drgr As DataGridViewRow
-        For i = 0 To maxRawCount - 1
-            drgr = D2.Rows(i)
+        Dim dgvRow As DataGridViewRow
+        For i = 0 To maxRowCount - 1
+            dgvRow = D2.Rows(i)
             For j = 0 To maxColumn - 1
-                drgr.Cells(j).Value = "第" & (i + 1) & "行 第" & (j + 1) & "列"
+                dgvRow.Cells(j).Value = "第" & (i + 1) & "行 第" & (j + 1) & "列"
             Next
         Next
 
@@ -52,23 +52,23 @@ Public Class SimpleReportTest
         D2.Rows(0).Cells(0).Value = "表格2"
 
         '添加一个定制的DataGridViewImageBoxColumn，并为它添加数据
-        Dim drgObjv As New DataGridViewCheckBoxColumn  '图片不容易保存成文本，DataGridViewImageColumn
-        Dim drgtBox As New DataGridViewImageColumn
-        drgtBox.HeaderText = "图片框"
-        drgtBox.Visible = True
-        drgtBox.ImageLayout = DataGridViewImageCellLayout.Zoom
-        D2.Columns.Add(drgtBox)
+        Dim checkBoxColumn As New DataGridViewCheckBoxColumn  '图片不容易保存成文本，DataGridViewImageColumn
+        Dim imageColumn As New DataGridViewImageColumn
+        imageColumn.HeaderText = "图片框"
+        imageColumn.Visible = True
+        imageColumn.ImageLayout = DataGridViewImageCellLayout.Zoom
+        D2.Columns.Add(imageColumn)
         ' Column 3 exists only after the image column is added. Only rows 0 and 3 get images.
         D2.Rows(0).Cells(3).Value = My.Resources.mybmp
         D2.Rows(3).Cells(3).Value = My.Resources.myico
 
-        drgObjv.HeaderText = "复选框"
-        drgObjv.Visible = True
+        checkBoxColumn.HeaderText = "复选框"
+        checkBoxColumn.Visible = True
         '添加复选框的值，注意，如果要设置复选框的值，必须知道设置它选中时， True 或 Yes 的值是什么,Aut,Mon,Sun,Yes,1,-1,True
-        drgObjv.TrueValue = "YES"
-        drgObjv.FalseValue = "NO"
-        D2.Columns.Add(drgObjv)
-        drgObjv.ThreeState = False
+        checkBoxColumn.TrueValue = "YES"
+        checkBoxColumn.FalseValue = "NO"
+        D2.Columns.Add(checkBoxColumn)
+        checkBoxColumn.ThreeState = False
         ' Column 4 is the check box column and exists only after its Add.
         D2.Rows(0).Cells(4).Value = "YES"
         D2.Rows(11).Cells(4).Value = "NO"
