@@ -8,7 +8,6 @@ Public Class Draw
         Dim pen As New Pen(Color.Blue)
         Dim pen1 As New Pen(Color.Red, 5) '指定画笔时笔冒样式为尖形 
         pen1.StartCap = System.Drawing.Drawing2D.LineCap.ArrowAnchor
-        Dim b As New SolidBrush(Color.Green)
         ' The gradient spans the whole printable diagonal, so lines covering only the left half
         ' show just part of the blue-to-red range.
         Dim pen_kind As New Pen(New LinearGradientBrush(New PointF(0, 0), New PointF(myp.PaperPrintWidth, myp.PaperPrintHeight), Color.Blue, Color.Red))
@@ -25,7 +24,6 @@ Public Class Draw
         Dim pen As New Pen(Color.Blue)
         Dim pen1 As New Pen(Color.Red, 5) '指定画笔时笔冒样式为尖形 
         pen1.StartCap = System.Drawing.Drawing2D.LineCap.ArrowAnchor
-        Dim b As New SolidBrush(Color.Green)
         Dim pen_kind As New Pen(New LinearGradientBrush(New PointF(0, 0), New PointF(myp.PaperPrintWidth, myp.PaperPrintHeight), Color.Blue, Color.Red))
         myp.DrawRectangle(pen, 0.0!, 0.0!, myp.PaperPrintWidth / 2, myp.PaperPrintHeight / 6)
         ' The fill starts at a fifth of the height, below the outline's bottom at a sixth, leaving
@@ -35,9 +33,8 @@ Public Class Draw
     End Sub
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
-        Dim path1 As New GraphicsPath
         '创建Path 
-        path1 = New GraphicsPath()
+        Dim path1 As New GraphicsPath()
 
         '定义画笔 
         Dim pen_kind As New Pen(New LinearGradientBrush(New PointF(0, 0), New PointF(myp.PaperPrintWidth, myp.PaperPrintHeight), Color.Blue, Color.Red))
@@ -63,13 +60,11 @@ Public Class Draw
     End Sub
 
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
-        Dim path1 As New GraphicsPath
         '创建Path 
-        path1 = New GraphicsPath()
+        Dim path1 As New GraphicsPath()
 
-        '定义画笔 
-        Dim pen_kind As New LinearGradientBrush(New PointF(0, 0), New PointF(myp.PaperPrintWidth, myp.PaperPrintHeight), Color.Blue, Color.Red)
-        Dim pen__kind As New Pen(pen_kind)
+        '定义画刷 
+        Dim brush_kind As New LinearGradientBrush(New PointF(0, 0), New PointF(myp.PaperPrintWidth, myp.PaperPrintHeight), Color.Blue, Color.Red)
         Dim matrix1 As Matrix = New Matrix()
         matrix1.RotateAt(45.0F, New PointF(200.0F, 400.0F))
 
@@ -82,7 +77,7 @@ Public Class Draw
 
         myp.NewDoc()
         myp.NewPage()
-        myp.DrawFillPath(path1, pen_kind, LinearGradientMode.Horizontal)
+        myp.DrawFillPath(path1, brush_kind, LinearGradientMode.Horizontal)
         myp.EndDoc()
     End Sub
 

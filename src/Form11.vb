@@ -96,7 +96,7 @@ Public Class Form11
         p.Currentx = 0
     End Sub
     Private Sub DrawContent(ByVal i As Integer, ByVal h As Single)
-        Dim fnt As New Font("栺体_GB2312", 10)
+        Dim fnt As New Font("楷体_GB2312", 10)
 
         p.DrawCell(CStr(i), colwidth(0), h, fnt, Color.Black, "1101", StringAlignment.Center, StringAlignment.Center, True, False, False, False, 6.0F, Color.Transparent, Color.Black, 0)
         Dim content As String = ""

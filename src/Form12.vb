@@ -82,7 +82,7 @@ Public Class Form12
     End Sub
     Private Sub DrawContent(ByVal i As Integer, ByVal h As Single)
         Dim fnt As Font
-        fnt = New Font("栺体_GB2312", 10)
+        fnt = New Font("楷体_GB2312", 10)
         p.DrawCell(i, colwidth(0), h, fnt, , "1101")
         p.DrawCell(i & "部门", colwidth(1), h, fnt, , "1101")
         Dim t As String = "内容"

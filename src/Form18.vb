@@ -96,7 +96,7 @@ Public Class Form18
         New Font("黑体", 25), 0)
         Me.myp.NewRow(Me.myp.LastDrawTextHeight)
 
-        Me.d1.DefaultCellStyle.Padding() = New Windows.Forms.Padding(5, 1, 1, 1)
+        Me.d1.DefaultCellStyle.Padding = New Windows.Forms.Padding(5, 1, 1, 1)
         Me.d1.GridColor = Color.Black
         Me.myp.PrintDGV( _
                           Me.d1, _

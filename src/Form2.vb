@@ -70,7 +70,6 @@ Public Class Form2
             myp.NewRow(300)
             myp.DrawFillRect(New RectangleF(myp.Currentx, myp.Currenty, 500, 400), Color.Red)
             myp.NewRow(400)
-            Dim cc As New ColorConverter()
             myp.DrawFillRect(New RectangleF(myp.Currentx, myp.Currenty, 500, 400), Color.Blue)
             myp.NewRow(400)
 

@@ -69,7 +69,7 @@ Partial Class Form21
         Me.myp.OuterBorder = False
         Me.myp.OuterBorderColor = System.Drawing.Color.Black
         Me.myp.OuterBorderWidth = 2!
-        Me.myp.PageUnits = CType(3, VBprinter.VB2008Print.PageExportUnit)
+        Me.myp.PageUnits = VBprinter.VB2008Print.PageExportUnit.Inch
         Me.myp.PaperKind = System.Drawing.Printing.PaperKind.A4
         Me.myp.PaperLandscape = False
         Me.myp.PaperMargins = New System.Drawing.Printing.Margins(100, 100, 50, 50)

@@ -44,7 +44,7 @@ Public Class Form26
         Next
 
         '往表格中写入数据
-        Dim row As DataGridViewRow, x1 As Integer
+        Dim row As DataGridViewRow
         ' The bound r - 1 is read once, while r is still 258, so rows 0 to 257 are filled before r
         ' is reused as the counter.
         For r = 0 To r - 1

@@ -161,7 +161,7 @@ Partial Class RichTextBoxPrint
         Me.myp.IsUseDGVPadding = True
         Me.myp.Location = New System.Drawing.Point(0, 0)
         Me.myp.Name = "myp"
-        Me.myp.PageUnits = VBprinter.VB2008Print.PageExportUnit.millimeter
+        Me.myp.PageUnits = VBprinter.VB2008Print.PageExportUnit.Millimeter
         Me.myp.PaperKind = System.Drawing.Printing.PaperKind.A4
         Me.myp.PaperLandscape = False
         Me.myp.PaperMargins = New System.Drawing.Printing.Margins(100, 100, 100, 100)

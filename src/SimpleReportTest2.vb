@@ -59,8 +59,8 @@ Public Class SimpleReportTest2
         D2.Columns.Add(图片列)
         ' Index 3 is the image column only because it is added after the three earlier columns;
         ' changing the Add order moves every index below.
-        D2.Rows(0).Cells(3).Value = My.Resources.myBMP
-        D2.Rows(3).Cells(3).Value = My.Resources.myICo
+        D2.Rows(0).Cells(3).Value = My.Resources.mybmp
+        D2.Rows(3).Cells(3).Value = My.Resources.myico
 
         复选列.HeaderText = "复选框"
         复选列.Visible = True

@@ -150,7 +150,7 @@ Partial Class doubleline
         Me.myp.OuterBorder = False
         Me.myp.OuterBorderColor = System.Drawing.Color.Black
         Me.myp.OuterBorderWidth = 5.08!
-        Me.myp.PageUnits = CType(0, VBprinter.VB2008Print.PageExportUnit)
+        Me.myp.PageUnits = VBprinter.VB2008Print.PageExportUnit.Millimeter
         Me.myp.PaperKind = System.Drawing.Printing.PaperKind.A4
         Me.myp.PaperLandscape = False
         Me.myp.PaperMargins = New System.Drawing.Printing.Margins(254, 254, 254, 254)

@@ -7,7 +7,7 @@ Public Class doubleline
 
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        myp.PageUnits = CType(0, VBprinter.VB2008Print.PageExportUnit)
+        myp.PageUnits = VBprinter.VB2008Print.PageExportUnit.Millimeter
         myp.IsUseDoubleLine = Me.gwxdoubleline.Checked
         ' Val reads only the leading number and returns 0 for non-numeric text instead of raising
         ' an error. The label gives the unit as 1/100 cm.

@@ -107,7 +107,7 @@ Partial Class printzdx
         Me.myp.IsUseDGVPadding = True
         Me.myp.Location = New System.Drawing.Point(0, 0)
         Me.myp.Name = "myp"
-        Me.myp.PageUnits = CType(3, VBprinter.VB2008Print.PageExportUnit)
+        Me.myp.PageUnits = VBprinter.VB2008Print.PageExportUnit.Inch
         Me.myp.PaperKind = System.Drawing.Printing.PaperKind.A4
         Me.myp.PaperLandscape = False
         Me.myp.PaperMargins = New System.Drawing.Printing.Margins(100, 100, 100, 100)

@@ -53,7 +53,7 @@ Public Class rotate
 
     Private Sub rotate_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Set this before InvalidatePreview so the first preview is built in inches.
-        myp.PageUnits = VBprinter.VB2008Print.PageExportUnit.inch
+        myp.PageUnits = VBprinter.VB2008Print.PageExportUnit.Inch
 
         myp.InvalidatePreview() '刷新预览（激活PrintDocument事件）
 
