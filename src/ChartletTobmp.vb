@@ -11,34 +11,34 @@ Public Class ChartletTobmp
         d1.Rows(0).Cells(0).Value = "张三" '第一列的内容
         Randomize()
 
-        Dim k, m, n, o, p As Integer
-        For k = 1 To d1.ColumnCount - 1
+        Dim i As Integer
+        For i = 1 To d1.ColumnCount - 1
             ' Rnd is in [0,1), so rounded scores run 0 to 100; column 0 holds the name and is
             ' skipped.
-            d1.Rows(0).Cells(k).Value = Math.Round(Rnd() * 100, 0)
+            d1.Rows(0).Cells(i).Value = Math.Round(Rnd() * 100, 0)
         Next
 
         d1.Rows(1).Cells(0).Value = "李四"
-        For m = 1 To d1.ColumnCount - 1
-            d1.Rows(1).Cells(m).Value = Math.Round(Rnd() * 100, 0)
+        For i = 1 To d1.ColumnCount - 1
+            d1.Rows(1).Cells(i).Value = Math.Round(Rnd() * 100, 0)
         Next
 
         d1.Rows(2).Cells(0).Value = "王五"
-        For n = 1 To d1.ColumnCount - 1
+        For i = 1 To d1.ColumnCount - 1
             Randomize()
-            d1.Rows(2).Cells(n).Value = Math.Round(Rnd() * 100, 0)
+            d1.Rows(2).Cells(i).Value = Math.Round(Rnd() * 100, 0)
         Next
 
         d1.Rows(3).Cells(0).Value = "麻六"
         Randomize()
-        For o = 1 To d1.ColumnCount - 1
-            d1.Rows(3).Cells(o).Value = Math.Round(Rnd() * 100, 0)
+        For i = 1 To d1.ColumnCount - 1
+            d1.Rows(3).Cells(i).Value = Math.Round(Rnd() * 100, 0)
         Next
 
         d1.Rows(4).Cells(0).Value = "小七"
         Randomize()
-        For p = 1 To d1.ColumnCount - 1
-            d1.Rows(4).Cells(p).Value = Math.Round(Rnd() * 100, 0)
+        For i = 1 To d1.ColumnCount - 1
+            d1.Rows(4).Cells(i).Value = Math.Round(Rnd() * 100, 0)
         Next
 
 

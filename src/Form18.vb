@@ -108,12 +108,12 @@ Public Class Form18
 
         Me.mychart.BindChartData(Me.d1)
 
-        Dim v1 As RectangleF
+        Dim chartRect As RectangleF
         ' Full print width, a third of print height: 270 high gives a 90-high chart.
-        v1 = New RectangleF(0, Me.myp.Currenty, Me.myp.PaperPrintWidth, Me.myp.PaperPrintHeight / 3)
-        Me.myp.DrawChart(Me.mychart, v1)
+        chartRect = New RectangleF(0, Me.myp.Currenty, Me.myp.PaperPrintWidth, Me.myp.PaperPrintHeight / 3)
+        Me.myp.DrawChart(Me.mychart, chartRect)
         ' Moving down by the chart height keeps the next text below it.
-        Me.myp.Currenty += v1.Height
+        Me.myp.Currenty += chartRect.Height
 
         Me.myp.DrawText( _
         "下面输出第2个表格的图表打印结果", _
@@ -124,9 +124,9 @@ Public Class Form18
         ' The same chart is rebound, so its type, title and 3D setting carry over.
         Me.mychart.BindChartData(Me.d2)
 
-        v1 = New RectangleF(0, Me.myp.Currenty, Me.myp.PaperPrintWidth, Me.myp.PaperPrintHeight / 3)
-        Me.myp.DrawChart(Me.mychart, v1)
-        Me.myp.Currenty += v1.Height
+        chartRect = New RectangleF(0, Me.myp.Currenty, Me.myp.PaperPrintWidth, Me.myp.PaperPrintHeight / 3)
+        Me.myp.DrawChart(Me.mychart, chartRect)
+        Me.myp.Currenty += chartRect.Height
 
         Me.myp.DrawText( _
         "表格下面还可以输出很多文字,可以图文混 打印", _
